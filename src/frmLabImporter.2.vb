@@ -233,49 +233,49 @@ Partial Public Class frmLabImporter
 
     End Sub
 
-    Private Sub dtpRequested_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub dtpRequested_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpRequested.ValueChanged
         dtpRequested.Format = DateTimePickerFormat.Custom
         dtpRequested.CustomFormat = "MM/dd/yyyy  HH:mm:ss"
     End Sub
 
-    Private Sub dtpObservationStart_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub dtpObservationStart_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpObservationStart.ValueChanged
         dtpObservationStart.Format = DateTimePickerFormat.Custom
         dtpObservationStart.CustomFormat = "MM/dd/yyyy  HH:mm:ss"
     End Sub
 
-    Private Sub dtpObservationEnd_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub dtpObservationEnd_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpObservationEnd.ValueChanged
         dtpObservationEnd.Format = DateTimePickerFormat.Custom
         dtpObservationEnd.CustomFormat = "MM/dd/yyyy  HH:mm:ss"
     End Sub
 
-    Private Sub dtpReceived_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub dtpReceived_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpReceived.ValueChanged
         dtpReceived.Format = DateTimePickerFormat.Custom
         dtpReceived.CustomFormat = "MM/dd/yyyy  HH:mm:ss"
     End Sub
 
-    Private Sub dtpResulted_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub dtpResulted_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpResulted.ValueChanged
         dtpResulted.Format = DateTimePickerFormat.Custom
         dtpResulted.CustomFormat = "MM/dd/yyyy  HH:mm:ss"
     End Sub
 
-    Private Sub LotAndExpDateToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LotAndExpDateToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LotAndExpDateToolStripMenuItem.Click
         frmLotExp.Show()
     End Sub
 
-    Private Sub SettingsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SettingsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SettingsToolStripMenuItem.Click
         Me.Hide()
         frmSettings.Show()
     End Sub
 
-    Private Sub CleanUpToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CleanUpToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CleanUpToolStripMenuItem.Click
         frmCleanUp.Show()
     End Sub
 
-    Private Sub ManagePatientstxtToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ManagePatientstxtToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ManagePatientstxtToolStripMenuItem1.Click
         frmManagePatients.Show()
     End Sub
 
-    Private Sub LoadLabCodesFromFileToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LoadLabCodesFromFileToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoadLabCodesFromFileToolStripMenuItem.Click
 
         OpenFileDialog1.Filter = "HL7 Files (*.hl7)|*.hl7"
         OpenFileDialog1.FileName = ""
@@ -399,7 +399,7 @@ Partial Public Class frmLabImporter
 
     End Sub
 
-    Private Sub ListOrderedLabsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ListOrderedLabsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListOrderedLabsToolStripMenuItem.Click
 
         ListOrderedLabs()
 
@@ -454,18 +454,18 @@ Partial Public Class frmLabImporter
 
     End Sub
 
-    Private Sub UpdateLabCodesFromPreviousResultToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub UpdateLabCodesFromPreviousResultToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpdateLabCodesFromPreviousResultToolStripMenuItem.Click
         frmUpdateCodes.Show()
     End Sub
 
-    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
         MsgBox("Lab Importer Pro" & " - Build: " & VersionDate & vbCrLf & vbCrLf & ChrW(169) & "2012-2015 by Sample Developer" & vbCrLf _
         & vbCrLf & "Registered to:  " & frmStartup.Clinic & vbCrLf & "License:  " & frmStartup.Version & vbCrLf & "Activation:  " & _
         frmStartup.Purchase & vbCrLf & vbCrLf & "Send module requests to:  requests@mail.example" & vbCrLf _
         & "Video tutorials at: www.tutorials.example", , "About Lab Importer Pro")
     End Sub
 
-    Private Sub CheckForUpdateToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckForUpdateToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckForUpdateToolStripMenuItem.Click
         Try
             My.Computer.Network.DownloadFile( _
          "http://www.updates.example/LabImporterPro/Program.version", _
@@ -484,13 +484,13 @@ Partial Public Class frmLabImporter
 
     End Sub
 
-    Private Sub StartOverToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub StartOverToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StartOverToolStripMenuItem.Click
 
         StartOver()
 
     End Sub
 
-    Private Sub ExitToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ExitToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
 
         'set settings
         frmSettings.SaveSettings()
@@ -524,15 +524,15 @@ Partial Public Class frmLabImporter
 
     End Sub
 
-    Private Sub rbtnPatients_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub rbtnPatients_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbtnPatients.CheckedChanged
         PatientsTxt()
     End Sub
 
-    Private Sub rbtnManual_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub rbtnManual_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbtnManual.CheckedChanged
         Manual()
     End Sub
 
-    Private Sub UpdatePatientstxtFromPraxisToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub UpdatePatientstxtFromPraxisToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpdatePatientstxtFromPraxisToolStripMenuItem.Click
 
         'open database 
         Dim cn As New ADODB.Connection
@@ -587,14 +587,14 @@ Partial Public Class frmLabImporter
         End Try
     End Sub
 
-    Private Sub boxPatientID_keypress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub boxPatientID_keypress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles boxPatientID.KeyPress
         'if enter
         If e.KeyChar = Chr(13) Then
             LookupID()
         End If
     End Sub
 
-    Private Sub boxPatientID_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub boxPatientID_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles boxPatientID.TextChanged
 
         If boxPatientID.Text = "" Then
             boxPatientID.BackColor = Color.Yellow
@@ -604,7 +604,7 @@ Partial Public Class frmLabImporter
 
     End Sub
 
-    Private Sub boxFName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub boxFName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles boxFName.TextChanged
 
         'set to uppercase
         boxFName.CharacterCasing = CharacterCasing.Upper
@@ -619,7 +619,7 @@ Partial Public Class frmLabImporter
 
     End Sub
 
-    Private Sub boxFName_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub boxFName_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles boxFName.Leave
         If boxFName.Text = "" Then
             boxFName.Text = "FIRST NAME"
             boxFName.BackColor = Color.Yellow
@@ -627,7 +627,7 @@ Partial Public Class frmLabImporter
     End Sub
 
 
-    Private Sub boxLName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub boxLName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles boxLName.TextChanged
 
         'set to uppercase
         boxLName.CharacterCasing = CharacterCasing.Upper
@@ -642,14 +642,14 @@ Partial Public Class frmLabImporter
 
     End Sub
 
-    Private Sub boxLName_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub boxLName_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles boxLName.Leave
         If boxLName.Text = "" Then
             boxLName.Text = "LAST NAME"
             boxLName.BackColor = Color.Yellow
         End If
     End Sub
 
-    Private Sub boxProviderLast_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub boxProviderLast_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles boxProviderLast.TextChanged
 
         'set to uppercase
         boxProviderLast.CharacterCasing = CharacterCasing.Upper
@@ -664,7 +664,7 @@ Partial Public Class frmLabImporter
 
     End Sub
 
-    Private Sub boxProviderLast_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub boxProviderLast_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles boxProviderLast.Leave
 
         If boxProviderLast.Text = "" Then
             boxProviderLast.Text = "PROV. LAST NAME"
@@ -673,12 +673,12 @@ Partial Public Class frmLabImporter
 
     End Sub
 
-    Private Sub boxProviderLast_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub boxProviderLast_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles boxProviderLast.DoubleClick
         frmChangePhysician.Show()
 
     End Sub
 
-    Private Sub boxProviderFirst_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub boxProviderFirst_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles boxProviderFirst.TextChanged
 
         'set to uppercase
         boxProviderFirst.CharacterCasing = CharacterCasing.Upper
@@ -693,7 +693,7 @@ Partial Public Class frmLabImporter
 
     End Sub
 
-    Private Sub boxProviderFirst_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub boxProviderFirst_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles boxProviderFirst.Leave
 
         If boxProviderFirst.Text = "" Then
             boxProviderFirst.Text = "PROV. FIRST NAME"
@@ -702,7 +702,7 @@ Partial Public Class frmLabImporter
 
     End Sub
 
-    Private Sub boxUPIN_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub boxUPIN_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles boxUPIN.TextChanged
 
         'set to uppercase
         boxUPIN.CharacterCasing = CharacterCasing.Upper
@@ -717,7 +717,7 @@ Partial Public Class frmLabImporter
 
     End Sub
 
-    Private Sub boxUPIN_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub boxUPIN_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles boxUPIN.Leave
 
         If boxUPIN.Text = "" Then
             If Settings(7, 0) = "U" Or Settings(7, 0) = "" Then
@@ -731,7 +731,7 @@ Partial Public Class frmLabImporter
 
     End Sub
 
-    Private Sub ckbxMultiFunction_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ckbxMultiFunction_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckbxMultiFunction.Click
 
         If rbtnPatients.Checked = True Then
 

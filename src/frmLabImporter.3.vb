@@ -5,7 +5,7 @@ Partial Public Class frmLabImporter
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub btnYesterday_Click(sender As Object, e As EventArgs)
+    Private Sub btnYesterday_Click(sender As Object, e As EventArgs) Handles btnYesterday.Click
         ' Today carries no time of day, so every picker gets midnight of the previous day.
         Dim day As Date = DateTime.Today
         day = day.AddDays(-1)
@@ -18,7 +18,7 @@ Partial Public Class frmLabImporter
 
     End Sub
 
-    Private Sub btnCopyTimes_Click(sender As Object, e As EventArgs)
+    Private Sub btnCopyTimes_Click(sender As Object, e As EventArgs) Handles btnCopyTimes.Click
         ' This copies both the date and the time of the requested value.
         Dim time As Date = dtpRequested.Value
 
@@ -188,11 +188,11 @@ Partial Public Class frmLabImporter
 
     End Sub
 
-    Private Sub btnLookupID_Click(sender As Object, e As EventArgs)
+    Private Sub btnLookupID_Click(sender As Object, e As EventArgs) Handles btnLookupID.Click
         LookupID()
     End Sub
 
-    Private Sub pbxSearch_Click(sender As Object, e As EventArgs)
+    Private Sub pbxSearch_Click(sender As Object, e As EventArgs) Handles pbxSearch.Click
         My.Forms.frmLookupPatient.Show()
     End Sub
 

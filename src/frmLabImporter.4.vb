@@ -10,7 +10,7 @@ Partial Public Class frmLabImporter
     ''' test whose temp file exists. The temp files are read by fixed row position, so each block
     ''' below depends on the exact row layout its entry screen wrote.
     ''' </summary>
-    Private Sub btxExport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btxExport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btxExport.Click
         ' AllSet and Duplicate are only assigned in this If, and only in manual mode with all four
         ' Validation flags true. In every other case, the checks further down see whatever values
         ' they already held.
@@ -62,7 +62,7 @@ Partial Public Class frmLabImporter
         ElseIf boxPatientID.Text = "" Or boxFName.Text = "FIRST NAME" Then
             MsgBox("Please enter a patient ID and click Lookup ID", MsgBoxStyle.OkOnly, "No ID Selected")
             boxPatientID.Select()
-        ElseIf ckbx0.Checked = False And ckbx1.Checked = False And ckbx2.Checked = False And ckbx3.Checked = False And ckbx5.Checked = False And ckbx6.Checked = False And ckbx7.Checked = False And ckbx8.Checked = False And ckbx9.Checked = False And ckbx10.Checked = False And ckbx11.Checked = False And ckbx13.Checked = False And ckbx14.Checked = False And ckbx15.Checked = False And ckbx16.Checked = False And ckbx17.Checked = False And ckbx19.Checked = False And ckbx20.Checked = False And ckbx21.Checked = False And ckbx23.Checked = False And ckbx24.Checked = False And ckbx25.Checked = False And ckbx28.Checked = False And ckbx29.Checked = False Then
+        ElseIf ckbx0.Checked = False And ckbx1.Checked = False And ckbx2.Checked = False And ckbx3.Checked = False And ckbx5.Checked = False And ckbx6.Checked = False And ckbx7.Checked = False And ckbx8.Checked = False And ckbx9.Checked = False And ckbx10.Checked = False And ckbx11.Checked = False And ckbx12.Checked = False And ckbx13.Checked = False And ckbx14.Checked = False And ckbx15.Checked = False And ckbx16.Checked = False And ckbx17.Checked = False And ckbx19.Checked = False And ckbx20.Checked = False And ckbx21.Checked = False And ckbx23.Checked = False And ckbx24.Checked = False And ckbx25.Checked = False And ckbx28.Checked = False And ckbx29.Checked = False Then
             MsgBox("Please select at least 1 lab to export", MsgBoxStyle.OkOnly, "No Labs Checked")
         Else
             'These declarations are next here due to possible time changes
@@ -648,7 +648,7 @@ Partial Public Class frmLabImporter
                 End Using
                 ' The test name in OBR-4 comes from the result row rather than a fixed string.
                 sw.WriteLine("OBR|" & LabNumber & "|" & ORCID & "|" & ORCID & "|" & EXPResults(2, 2) & "^" & EXPResults(0, 0) & "||" & Requested & "|" & ObservationStart & "|" & ObservationEnd & "||||||" & Received & "|Whole Blood|" & Provider & "^^^^^^^" & Settings(7, 0) & "|" & Settings(3, 0) & "|||" & Settings(1, 0) & "|" & Settings(2, 0) & "|" & Resulted & "|||F|||||||||" & cbxTechnician.Text & "||" & Requested)
-                sw.WriteLine("OBX|1|NM|2339.0^" & EXPResults(0, 0) & "||" & EXPResults(0, 1) & "|mg/dL|" & EXPResults(0, 3) & "|" & EXPResults(0, 4) & "|||F|||" & ObservationStart)
+                sw.WriteLine("OBX|1|NM|2339-0^" & EXPResults(0, 0) & "||" & EXPResults(0, 1) & "|mg/dL|" & EXPResults(0, 3) & "|" & EXPResults(0, 4) & "|||F|||" & ObservationStart)
                 ' Compared as a number: 0 writes Yes and any other number No. Empty or non-numeric
                 ' text raises InvalidCastException.
                 If EXPResults(0, 2) = 0 Then

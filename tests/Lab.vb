@@ -1,0 +1,43 @@
+' The main window as a test meets it: opened behind the licence check, a patient looked up, an export.
+Module Lab
+
+    ''' <summary>The result folder that Main writes into the settings.</summary>
+    Public Results As String
+
+    ''' <summary>
+    ''' Opens the main window in a new folder, as the licence check does once it has passed. With
+    ''' settings, SettingsPro.sli names a result folder and shows every lab; without, it is a
+    ''' first run.
+    ''' </summary>
+    Public Function Main(Optional ByVal settings As Boolean = True) As frmLabImporter
+        Dim dir = Ui.NewFolder()
+        frmLabImporter.Settings = New String(10, 30) {}
+        frmLabImporter.LotExp = New String(29, 6) {}
+        If settings Then
+            Results = Path.Combine(dir, "results") & "/"
+            Directory.CreateDirectory(Results)
+            File.WriteAllLines("SettingsPro.sli", {Results, "Test Lab", "1 Main St", "555-0100", "TECH A|TECH B||||",
+                "29" & String.Concat(Enumerable.Repeat("|0", 30)), "|", "U",
+                "8|0|0|0||" & Now.ToString("MM-dd-yyyy") & "||True|1|", "|"})
+        End If
+        Ui.Forms.frmLabImporter.Show()
+        Ui.Pump()
+        Return Ui.Forms.frmLabImporter
+    End Function
+
+    ''' <summary>Looks up a patient of Patients.txt by ID on the main window.</summary>
+    Public Sub Patient(ByVal id As String)
+        Ui.Forms.frmLabImporter.boxPatientID.Text = id
+        Ui.Forms.frmLabImporter.btnLookupID.PerformClick()
+    End Sub
+
+    ''' <summary>Clicks Export on the main window; returns the lines of the HL7 file it wrote, or Nothing.</summary>
+    Public Function Export() As String()
+        Dim before = Directory.GetFiles(Results)
+        Ui.Forms.frmLabImporter.btxExport.PerformClick()
+        Dim made = Directory.GetFiles(Results).Except(before).ToList()
+        If made.Count = 0 Then Return Nothing
+        Return File.ReadAllLines(made.Single())
+    End Function
+
+End Module
