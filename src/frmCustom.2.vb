@@ -7,31 +7,31 @@ Partial Public Class frmCustom
     ''' field is that result rather than the raw typing. Leave fires on every exit from the box,
     ''' even when nothing was edited, so the check repeats each time focus moves on.
     ''' </summary>
-    Private Sub boxLOINC24_Leave(sender As Object, e As EventArgs)
+    Private Sub boxLOINC24_Leave(sender As Object, e As EventArgs) Handles boxLOINC24.Leave
         boxLOINC24.Text = CheckLOINC(boxLOINC24.Text)
     End Sub
 
-    Private Sub boxLOINC25_Leave(sender As Object, e As EventArgs)
+    Private Sub boxLOINC25_Leave(sender As Object, e As EventArgs) Handles boxLOINC25.Leave
         boxLOINC25.Text = CheckLOINC(boxLOINC25.Text)
     End Sub
 
-    Private Sub boxLOINC26_Leave(sender As Object, e As EventArgs)
+    Private Sub boxLOINC26_Leave(sender As Object, e As EventArgs) Handles boxLOINC26.Leave
         boxLOINC26.Text = CheckLOINC(boxLOINC26.Text)
     End Sub
 
-    Private Sub boxLOINC27_Leave(sender As Object, e As EventArgs)
+    Private Sub boxLOINC27_Leave(sender As Object, e As EventArgs) Handles boxLOINC27.Leave
         boxLOINC27.Text = CheckLOINC(boxLOINC27.Text)
     End Sub
 
-    Private Sub boxLOINC28_Leave(sender As Object, e As EventArgs)
+    Private Sub boxLOINC28_Leave(sender As Object, e As EventArgs) Handles boxLOINC28.Leave
         boxLOINC28.Text = CheckLOINC(boxLOINC28.Text)
     End Sub
 
-    Private Sub boxLOINC29_Leave(sender As Object, e As EventArgs)
+    Private Sub boxLOINC29_Leave(sender As Object, e As EventArgs) Handles boxLOINC29.Leave
         boxLOINC29.Text = CheckLOINC(boxLOINC29.Text)
     End Sub
 
-    Private Sub boxLOINC30_Leave(sender As Object, e As EventArgs)
+    Private Sub boxLOINC30_Leave(sender As Object, e As EventArgs) Handles boxLOINC30.Leave
         boxLOINC30.Text = CheckLOINC(boxLOINC30.Text)
     End Sub
 #End Region
@@ -42,7 +42,7 @@ Partial Public Class frmCustom
     ''' ckbNote0 sets 0 and ckbxNote29 sets 29. Unlike the value and range boxes, there is no offset
     ''' here.
     ''' </summary>
-    Private Sub ckbNote0_Click(sender As Object, e As EventArgs)
+    Private Sub ckbNote0_Click(sender As Object, e As EventArgs) Handles ckbxNote0.Click
         NoteNumber = 0
         ' NoteNumber is assigned before Show so the row index is already in place when the note
         ' window opens. frmNote here is the form's default instance. Show is modeless and returns
@@ -51,72 +51,72 @@ Partial Public Class frmCustom
         frmNote.Show()
     End Sub
 
-    Private Sub ckbxNote1_Click(sender As Object, e As EventArgs)
+    Private Sub ckbxNote1_Click(sender As Object, e As EventArgs) Handles ckbxNote1.Click
         NoteNumber = 1
         frmNote.Show()
     End Sub
 
-    Private Sub ckbxNote2_Click(sender As Object, e As EventArgs)
+    Private Sub ckbxNote2_Click(sender As Object, e As EventArgs) Handles ckbxNote2.Click
         NoteNumber = 2
         frmNote.Show()
     End Sub
 
-    Private Sub ckbxNote3_Click(sender As Object, e As EventArgs)
+    Private Sub ckbxNote3_Click(sender As Object, e As EventArgs) Handles ckbxNote3.Click
         NoteNumber = 3
         frmNote.Show()
     End Sub
 
-    Private Sub ckbxNote4_Click(sender As Object, e As EventArgs)
+    Private Sub ckbxNote4_Click(sender As Object, e As EventArgs) Handles ckbxNote4.Click
         NoteNumber = 4
         frmNote.Show()
     End Sub
 
-    Private Sub ckbxNote5_Click(sender As Object, e As EventArgs)
+    Private Sub ckbxNote5_Click(sender As Object, e As EventArgs) Handles ckbxNote5.Click
         NoteNumber = 5
         frmNote.Show()
     End Sub
 
-    Private Sub ckbxNote6_Click(sender As Object, e As EventArgs)
+    Private Sub ckbxNote6_Click(sender As Object, e As EventArgs) Handles ckbxNote6.Click
         NoteNumber = 6
         frmNote.Show()
     End Sub
 
-    Private Sub ckbxNote7_Click(sender As Object, e As EventArgs)
+    Private Sub ckbxNote7_Click(sender As Object, e As EventArgs) Handles ckbxNote7.Click
         NoteNumber = 7
         frmNote.Show()
     End Sub
 
-    Private Sub ckbxNote8_Click(sender As Object, e As EventArgs)
+    Private Sub ckbxNote8_Click(sender As Object, e As EventArgs) Handles ckbxNote8.Click
         NoteNumber = 8
         frmNote.Show()
     End Sub
 
-    Private Sub ckbxNote9_Click(sender As Object, e As EventArgs)
+    Private Sub ckbxNote9_Click(sender As Object, e As EventArgs) Handles ckbxNote9.Click
         NoteNumber = 9
         frmNote.Show()
     End Sub
 
-    Private Sub ckbxNote10_Click(sender As Object, e As EventArgs)
+    Private Sub ckbxNote10_Click(sender As Object, e As EventArgs) Handles ckbxNote10.Click
         NoteNumber = 10
         frmNote.Show()
     End Sub
 
-    Private Sub ckbxNote11_Click(sender As Object, e As EventArgs)
+    Private Sub ckbxNote11_Click(sender As Object, e As EventArgs) Handles ckbxNote11.Click
         NoteNumber = 11
         frmNote.Show()
     End Sub
 
-    Private Sub ckbxNote12_Click(sender As Object, e As EventArgs)
+    Private Sub ckbxNote12_Click(sender As Object, e As EventArgs) Handles ckbxNote12.Click
         NoteNumber = 12
         frmNote.Show()
     End Sub
 
-    Private Sub ckbxNote13_Click(sender As Object, e As EventArgs)
+    Private Sub ckbxNote13_Click(sender As Object, e As EventArgs) Handles ckbxNote13.Click
         NoteNumber = 13
         frmNote.Show()
     End Sub
 
-    Private Sub ckbxNote14_Click(sender As Object, e As EventArgs)
+    Private Sub ckbxNote14_Click(sender As Object, e As EventArgs) Handles ckbxNote14.Click
         NoteNumber = 14
         frmNote.Show()
     End Sub

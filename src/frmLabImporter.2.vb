@@ -307,13 +307,13 @@ Partial Public Class frmLabImporter
                     dtpRequested.Text = dateArray(1) _
                         & "/" & dateArray(2) _
                         & "/" & dateArray(0) _
-                        & " " & dateArray(3) _
+                        & "  " & dateArray(3) _
                         & ":" & dateArray(4) _
                         & ":" & dateArray(5)
                     dtpReceived.Text = dateArray(1) _
                         & "/" & dateArray(2) _
                         & "/" & dateArray(0) _
-                        & " " & dateArray(3) _
+                        & "  " & dateArray(3) _
                         & ":" & dateArray(4) _
                         & ":" & dateArray(5)
 

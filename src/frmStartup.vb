@@ -22,6 +22,12 @@ Public Class frmStartup
             Version = Token.ReadString()
             Purchase = CDate(Token.ReadString())
         End Using
+
+        If Version = "Trial" Then
+            frmTrialTime.Show()
+        Else
+            frmLabImporter.Show()
+        End If
     End Sub
 
     ''' <summary>

@@ -91,6 +91,15 @@ Module Ui
         Pump()
     End Sub
 
+    ''' <summary>For OnModal: types a path into the open file dialog and clicks Open.</summary>
+    Public Function ChooseFile(ByVal dialog As FileDialog, ByVal path As String) As Action(Of Form)
+        Return Sub(f)
+                   Dim field = Function(name As String) GetType(FileDialog).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog)
+                   DirectCast(field("fileNameComboBox"), ComboBox).Text = path
+                   DirectCast(field("openSaveButton"), Button).PerformClick()
+               End Sub
+    End Function
+
     Public Sub Pump()
         For i = 1 To 3
             Application.DoEvents()
