@@ -292,10 +292,6 @@ Partial Public Class frmCustom
     Private Sub lnkGetLabs_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles lnkGetLabs.LinkClicked
         System.Diagnostics.Process.Start("http://www.labsoftware.example/LabImporterPro/CustomLabs")
     End Sub
-
-    Private Sub lnkLOINC_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles lnkLOINC.LinkClicked
-        System.Diagnostics.Process.Start("http://www.welvodexsoftware.com/LabImporterPro/LOINC_Top_2000.pdf")
-    End Sub
 #End Region
 
 #Region "Results"

@@ -3,7 +3,7 @@ Public Class CustomLabTests
 
     ''' <summary>Opens Custom Labs from the main window for patient 0001.</summary>
     Private Function Open() As frmCustom
-        Dim main = Lab.Main()
+        Dim main = Lab.MainWindow()
         Lab.Patient("0001")
         Ui.Fire(main.ckbx29, "Click")
         Return Ui.Forms.frmCustom

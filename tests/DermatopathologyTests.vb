@@ -5,7 +5,7 @@ Public Class DermatopathologyTests
     <Fact>
     Public Sub Specimen_is_kept_and_exported_in_the_export_order()
         Ui.Run(Sub()
-                   Dim main = Lab.Main()
+                   Dim main = Lab.MainWindow()
                    Lab.Patient("0001")
                    main.boxOrderID.Text = "ORD55"
                    Ui.Fire(main.ckbx28, "Click")
@@ -58,7 +58,7 @@ Public Class DermatopathologyTests
     <Fact>
     Public Sub Entry_without_site_is_refused_and_Cancel_leaves_the_test_unchecked()
         Ui.Run(Sub()
-                   Dim main = Lab.Main()
+                   Dim main = Lab.MainWindow()
                    Ui.Fire(main.ckbx28, "Click")
                    Dim f = Ui.Forms.frmDermatopathology
                    Assert.Equal(Drawing.Color.Yellow, f.boxSite.BackColor)
@@ -75,7 +75,7 @@ Public Class DermatopathologyTests
     <Fact>
     Public Sub Section_emptied_on_a_later_save_is_no_longer_exported()
         Ui.Run(Sub()
-                   Dim main = Lab.Main()
+                   Dim main = Lab.MainWindow()
                    Lab.Patient("0001")
                    Ui.Fire(main.ckbx28, "Click")
                    Dim f = Ui.Forms.frmDermatopathology

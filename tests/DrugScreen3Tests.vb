@@ -13,7 +13,7 @@ Public Class DrugScreen3Tests
     <Fact>
     Public Sub Standard_cup_positive_negative_and_not_used_are_kept_and_exported()
         Ui.Run(Sub()
-                   Dim main = Lab.Main()
+                   Dim main = Lab.MainWindow()
                    frmLabImporter.LotExp(1, 2) = "CUP2"
                    frmLabImporter.LotExp(1, 3) = "06/30/2027"
                    Lab.Patient("0001")
@@ -57,7 +57,7 @@ Public Class DrugScreen3Tests
     <Fact>
     Public Sub Custom_cup_typed_with_LOINC_switches_the_screen_and_its_result_IDs()
         Ui.Run(Sub()
-                   Dim main = Lab.Main()
+                   Dim main = Lab.MainWindow()
                    Lab.Patient("0001")
                    Ui.Fire(main.ckbx1, "Click")
                    Dim f = Ui.Forms.frmDrugScreen3

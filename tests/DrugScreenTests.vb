@@ -10,7 +10,7 @@ Public Class DrugScreenTests
     <Fact>
     Public Sub Cassette_results_are_saved_reopened_and_exported()
         Ui.Run(Sub()
-                   Dim main = Lab.Main()
+                   Dim main = Lab.MainWindow()
                    Lab.Patient("0001")
                    Ui.Fire(main.ckbx0, "Click")
                    Dim f = Ui.Forms.frmDrugScreen1
@@ -44,7 +44,7 @@ Public Class DrugScreenTests
     <Fact>
     Public Sub Custom_cassette_fills_LOINC_refuses_a_bad_one_and_switches_the_screen()
         Ui.Run(Sub()
-                   Dim main = Lab.Main()
+                   Dim main = Lab.MainWindow()
                    Lab.Patient("0001")
                    Ui.Fire(main.ckbx0, "Click")
                    Dim f = Ui.Forms.frmDrugScreen1
@@ -87,7 +87,7 @@ Public Class DrugScreenTests
     <Fact>
     Public Sub Custom_drug_screen_results_are_saved_reopened_and_exported()
         Ui.Run(Sub()
-                   Dim main = Lab.Main()
+                   Dim main = Lab.MainWindow()
                    Lab.Patient("0002")
                    ' Cancel without a saved file leaves the test unticked.
                    Ui.Fire(main.ckbx2, "Click")

@@ -26,7 +26,7 @@ Public Class HelperWindowsTests
     <Fact>
     Public Sub Print_Result_on_Influenza_comes_out_as_a_PDF_with_the_result()
         Ui.Run(Sub()
-                   Dim main = Lab.Main()
+                   Dim main = Lab.MainWindow()
                    Lab.Patient("0001")
                    Ui.Fire(main.ckbx5, "Click")
                    Dim f = Ui.Forms.frmInfluenza
@@ -43,7 +43,7 @@ Public Class HelperWindowsTests
     <Fact>
     Public Sub A_long_printout_goes_on_over_pages_without_losing_lines()
         Ui.Run(Sub()
-                   Lab.Main()
+                   Lab.MainWindow()
                    Dim text = Printed(Sub()
                                           Ui.Forms.frmPrintPreview.boxPrintPreview.Text = String.Join(vbCrLf, Enumerable.Range(1, 120).Select(Function(i) "Line " & i))
                                           Ui.Forms.frmPrintPreview.Show()
@@ -56,7 +56,7 @@ Public Class HelperWindowsTests
     <Fact>
     Public Sub An_unknown_printer_is_reported_and_the_screen_goes_on()
         Ui.Run(Sub()
-                   Dim main = Lab.Main()
+                   Dim main = Lab.MainWindow()
                    frmLabImporter.Settings(8, 6) = "NoSuchPrinter"
                    Ui.Fire(main.ckbx5, "Click")
                    Ui.Forms.frmInfluenza.btnPrintResult.PerformClick()
@@ -71,7 +71,7 @@ Public Class HelperWindowsTests
     <Fact>
     Public Sub Three_lots_entered_for_a_row_are_saved_and_offered_by_its_screen()
         Ui.Run(Sub()
-                   Dim main = Lab.Main()
+                   Dim main = Lab.MainWindow()
                    main.LotAndExpDateToolStripMenuItem.PerformClick()
                    Dim lots = Ui.Forms.frmLotExp
                    Ui.Fire(lots.boxLot5, "DoubleClick")
@@ -96,7 +96,7 @@ Public Class HelperWindowsTests
     <Fact>
     Public Sub Clean_Up_hides_and_shows_labs_and_the_choice_survives_a_restart()
         Ui.Run(Sub()
-                   Dim main = Lab.Main()
+                   Dim main = Lab.MainWindow()
                    main.CleanUpToolStripMenuItem.PerformClick()
                    Dim c = Ui.Forms.frmCleanUp
                    Dim flu = c.clbLabs.Items.IndexOf("Influenza A/B")
@@ -139,7 +139,7 @@ Public Class HelperWindowsTests
     <Fact>
     Public Sub A_patient_edited_and_one_deleted_in_Patients_txt_are_then_looked_up()
         Ui.Run(Sub()
-                   Dim main = Lab.Main()
+                   Dim main = Lab.MainWindow()
                    main.ManagePatientstxtToolStripMenuItem1.PerformClick()
                    Dim f = Ui.Forms.frmManagePatients
                    Assert.Equal(2, f.dgvPatients.Rows.Count)
@@ -158,7 +158,7 @@ Public Class HelperWindowsTests
     <Fact>
     Public Sub Update_Lab_Codes_puts_an_ordered_code_into_a_previous_result()
         Ui.Run(Sub()
-                   Dim main = Lab.Main()
+                   Dim main = Lab.MainWindow()
                    Lab.Patient("0001")
                    Ui.Fire(main.ckbx5, "Click")
                    Ui.Forms.frmInfluenza.btnSave.PerformClick()

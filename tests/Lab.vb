@@ -1,7 +1,7 @@
 ' The main window as a test meets it: opened behind the licence check, a patient looked up, an export.
 Module Lab
 
-    ''' <summary>The result folder that Main writes into the settings.</summary>
+    ''' <summary>The result folder that MainWindow writes into the settings.</summary>
     Public Results As String
 
     ''' <summary>
@@ -9,7 +9,7 @@ Module Lab
     ''' settings, SettingsPro.sli names a result folder and shows every lab; without, it is a
     ''' first run.
     ''' </summary>
-    Public Function Main(Optional ByVal settings As Boolean = True) As frmLabImporter
+    Public Function MainWindow(Optional ByVal settings As Boolean = True) As frmLabImporter
         Dim dir = Ui.NewFolder()
         frmLabImporter.Settings = New String(10, 30) {}
         frmLabImporter.LotExp = New String(29, 6) {}
@@ -24,6 +24,19 @@ Module Lab
         Ui.Pump()
         Return Ui.Forms.frmLabImporter
     End Function
+
+    ''' <summary>
+    ''' The test assembly run as a program (by Exit_saves_the_settings_and_removes_the_temp_folder):
+    ''' opens the main window, prints its folder, changes a setting and clicks Exit, which ends
+    ''' the process.
+    ''' </summary>
+    Sub Main()
+        Dim window = MainWindow()
+        Console.WriteLine(Environment.CurrentDirectory)
+        Console.Out.Flush()
+        frmLabImporter.Settings(3, 0) = "555-0199"
+        window.ExitToolStripMenuItem.PerformClick()
+    End Sub
 
     ''' <summary>Looks up a patient of Patients.txt by ID on the main window.</summary>
     Public Sub Patient(ByVal id As String)

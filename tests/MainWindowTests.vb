@@ -3,7 +3,7 @@ Public Class MainWindowTests
     <Fact>
     Public Sub First_run_creates_the_files_and_asks_which_labs_to_show()
         Ui.Run(Sub()
-                   Dim main = Lab.Main(settings:=False)
+                   Dim main = Lab.MainWindow(settings:=False)
                    For Each name In {"Patients.txt", "LotExpPro.sli", "SettingsPro.sli"}
                        Assert.True(File.Exists(name), name)
                    Next
@@ -16,7 +16,7 @@ Public Class MainWindowTests
     <Fact>
     Public Sub Lookup_by_ID_fills_the_patient_or_says_why_not()
         Ui.Run(Sub()
-                   Dim main = Lab.Main()
+                   Dim main = Lab.MainWindow()
                    main.boxPatientID.Text = "0002"
                    Ui.Fire(main.boxPatientID, "KeyPress", New KeyPressEventArgs(ChrW(13)))
                    Assert.Equal({"MARY", "IMAGINARY", "FEMALE", "10/31/1975", "U123456"},
@@ -31,7 +31,7 @@ Public Class MainWindowTests
     <Fact>
     Public Sub Search_by_last_name_picks_the_patient()
         Ui.Run(Sub()
-                   Dim main = Lab.Main()
+                   Dim main = Lab.MainWindow()
                    Ui.Fire(main.pbxSearch, "Click")
                    Dim search = Ui.Forms.frmLookupPatient
                    search.boxLastName.Text = "imag"
@@ -46,7 +46,7 @@ Public Class MainWindowTests
     <Fact>
     Public Sub Manual_entry_is_checked_added_to_Patients_txt_and_a_duplicate_refused()
         Ui.Run(Sub()
-                   Dim main = Lab.Main()
+                   Dim main = Lab.MainWindow()
                    main.rbtnManual.Checked = True
                    Assert.Equal(Drawing.Color.Yellow, main.boxFName.BackColor)
                    main.boxPatientID.Text = "0001"
@@ -71,7 +71,7 @@ Public Class MainWindowTests
     <Fact>
     Public Sub Another_provider_takes_the_results()
         Ui.Run(Sub()
-                   Dim main = Lab.Main()
+                   Dim main = Lab.MainWindow()
                    File.AppendAllText("Patients.txt", "0003|AL|BOND|MALE|02/02/1960|N555|WELBY|MARCUS|" & vbCrLf)
                    Lab.Patient("0001")
                    Ui.Fire(main.ckbxMultiFunction, "Click")
@@ -84,22 +84,26 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
-    Public Sub Yesterday_and_Copy_Times_set_the_pickers()
+    Public Sub Yesterday_and_Copy_Times_set_the_pickers_and_Start_Over_resets_them()
         Ui.Run(Sub()
-                   Dim main = Lab.Main()
+                   Dim main = Lab.MainWindow()
                    main.btnYesterday.PerformClick()
                    Assert.Equal(Today.AddDays(-1), main.dtpResulted.Value)
                    main.dtpRequested.Value = #3/4/2024 10:20:30 AM#
                    main.btnCopyTimes.PerformClick()
                    Assert.Equal(#3/4/2024 10:20:30 AM#, main.dtpObservationEnd.Value)
                    Assert.Equal(#3/4/2024 10:20:30 AM#, main.dtpReceived.Value)
+                   main.ckbx5.Checked = True
+                   main.StartOverToolStripMenuItem.PerformClick()
+                   Assert.False(main.ckbx5.Checked)
+                   Assert.Equal(Today, main.dtpReceived.Value.Date)
                End Sub)
     End Sub
 
     <Fact>
     Public Sub Export_writes_one_HL7_file_then_starts_over()
         Ui.Run(Sub()
-                   Dim main = Lab.Main()
+                   Dim main = Lab.MainWindow()
                    Lab.Patient("0001")
                    Ui.Fire(main.ckbx5, "Click")
                    Assert.False(main.Enabled)
@@ -123,7 +127,7 @@ Public Class MainWindowTests
     <Fact>
     Public Sub Export_refuses_with_the_first_thing_missing()
         Ui.Run(Sub()
-                   Dim main = Lab.Main()
+                   Dim main = Lab.MainWindow()
                    frmLabImporter.Settings(0, 0) = ""
                    Lab.Export()
                    Ui.Forms.frmSettings.Close()
@@ -143,9 +147,19 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub Exit_saves_the_settings_and_removes_the_temp_folder()
+        Dim run As New ProcessStartInfo("mono", """" & GetType(Lab).Assembly.Location & """") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Dim child = Process.Start(run)
+        Dim dir = child.StandardOutput.ReadLine()
+        Assert.True(child.WaitForExit(60000))
+        Assert.Equal("555-0199", File.ReadAllLines(Path.Combine(dir, "SettingsPro.sli"))(3))
+        Assert.False(Directory.Exists(Path.Combine(dir, "TempFiles0")))
+    End Sub
+
+    <Fact>
     Public Sub Order_file_fills_the_patient_and_the_ordered_labs()
         Ui.Run(Sub()
-                   Dim main = Lab.Main()
+                   Dim main = Lab.MainWindow()
                    main.ListOrderedLabsToolStripMenuItem.PerformClick()
                    File.WriteAllLines("order.hl7", {"MSH|^~\&|EMR||LAB||20240304102030||ORM|1|P|2.3",
                        "PID|1|0042||0042|SMITH^JANE||19800115|F", "ORC|NW||||||NP1234567890^HOUSE^GREG",
@@ -168,7 +182,7 @@ Public Class MainWindowTests
     <Fact>
     Public Sub Check_for_Update_and_About()
         Ui.Run(Sub()
-                   Dim main = Lab.Main()
+                   Dim main = Lab.MainWindow()
                    main.CheckForUpdateToolStripMenuItem.PerformClick()
                    Assert.Equal("You have the most recent version.", Ui.Forms.frmUpdate.lblText.Text)
                    Ui.Forms.frmUpdate.Close()
@@ -184,7 +198,7 @@ Public Class MainWindowTests
     <Fact>
     Public Sub Lot_and_settings_are_saved_and_read_back()
         Ui.Run(Sub()
-                   Dim main = Lab.Main()
+                   Dim main = Lab.MainWindow()
                    main.LotAndExpDateToolStripMenuItem.PerformClick()
                    Ui.Forms.frmLotExp.boxLot5.Text = "FLU42"
                    Ui.Forms.frmLotExp.boxExp5.Text = "12/2027"

@@ -9,7 +9,7 @@ Public Class PraxisTests
     <Fact>
     Public Sub Update_rewrites_Patients_txt_and_a_patient_is_then_found()
         Ui.Run(Sub()
-                   Dim main = Lab.Main()
+                   Dim main = Lab.MainWindow()
                    main.UpdatePatientstxtFromPraxisToolStripMenuItem.PerformClick()
                    Assert.Contains("Update Patients.txt|Patients.txt successfully updated", Ui.Seen)
                    Dim lines = File.ReadAllLines("Patients.txt")
@@ -26,7 +26,7 @@ Public Class PraxisTests
     <Fact>
     Public Sub With_the_database_stopped_the_error_shows_and_Patients_txt_stays()
         Ui.Run(Sub()
-                   Lab.Main()
+                   Lab.MainWindow()
                    Dim before = File.ReadAllText("Patients.txt")
                    Postgres("stop")
                    Try

@@ -13,7 +13,7 @@ Public Class ResultScreens1Tests
     <Fact>
     Public Sub FSBG_high_non_fasting_glucose_is_kept_and_exported_against_its_range()
         Ui.Run(Sub()
-                   Dim main = Lab.Main()
+                   Dim main = Lab.MainWindow()
                    Lab.Patient("0001")
                    Ui.Fire(main.ckbx7, "Click")
                    Dim f = Ui.Forms.frmFSBG
@@ -41,7 +41,7 @@ Public Class ResultScreens1Tests
     <Fact>
     Public Sub FSBG_refuses_a_glucose_that_is_not_a_number()
         Ui.Run(Sub()
-                   Dim main = Lab.Main()
+                   Dim main = Lab.MainWindow()
                    Ui.Fire(main.ckbx7, "Click")
                    Dim f = Ui.Forms.frmFSBG
                    Dim key As New KeyPressEventArgs("x"c)
@@ -62,7 +62,7 @@ Public Class ResultScreens1Tests
     <Fact>
     Public Sub HPylori1_high_breath_result_is_kept_and_exported_with_its_two_readings()
         Ui.Run(Sub()
-                   Dim main = Lab.Main()
+                   Dim main = Lab.MainWindow()
                    Lab.Patient("0001")
                    Ui.Fire(main.ckbx8, "Click")
                    Dim f = Ui.Forms.frmHPylori1
@@ -88,7 +88,7 @@ Public Class ResultScreens1Tests
     <Fact>
     Public Sub HPylori2_positive_is_kept_with_the_second_lot_and_its_expiry()
         Ui.Run(Sub()
-                   Dim main = Lab.Main()
+                   Dim main = Lab.MainWindow()
                    Lab.Patient("0001")
                    frmLabImporter.LotExp(9, 2) = "HP2B"
                    frmLabImporter.LotExp(9, 3) = "03/2028"
@@ -113,7 +113,7 @@ Public Class ResultScreens1Tests
     <Fact>
     Public Sub StrepA_keeps_the_code_of_the_ordered_lab_in_its_short_lot_line()
         Ui.Run(Sub()
-                   Dim main = Lab.Main()
+                   Dim main = Lab.MainWindow()
                    Lab.Patient("0001")
                    frmLabImporter.Settings(10, 0) = "SA1^Quest"
                    Ui.Fire(main.ckbx10, "Click")

@@ -13,7 +13,7 @@ Public Class ResultScreens2Tests
     <Fact>
     Public Sub Mono_positive_is_kept_and_exported_with_the_default_code()
         Ui.Run(Sub()
-                   Dim main = Lab.Main()
+                   Dim main = Lab.MainWindow()
                    Lab.Patient("0001")
                    Ui.Fire(main.ckbx11, "Click")
                    Dim f = Ui.Forms.frmMono
@@ -41,7 +41,7 @@ Public Class ResultScreens2Tests
     <Fact>
     Public Sub RSV_puts_its_code_and_specimen_in_the_OBR()
         Ui.Run(Sub()
-                   Dim main = Lab.Main()
+                   Dim main = Lab.MainWindow()
                    Lab.Patient("0001")
                    Ui.Fire(main.ckbx12, "Click")
                    Dim f = Ui.Forms.frmRSV
@@ -65,7 +65,7 @@ Public Class ResultScreens2Tests
     <Fact>
     Public Sub HCV_takes_the_code_of_the_ordered_lab_picked()
         Ui.Run(Sub()
-                   Dim main = Lab.Main()
+                   Dim main = Lab.MainWindow()
                    Lab.Patient("0001")
                    frmLabImporter.Settings(10, 0) = "LC9^LabCorp"
                    Ui.Fire(main.ckbx13, "Click")
@@ -87,7 +87,7 @@ Public Class ResultScreens2Tests
     <Fact>
     Public Sub HIV_starts_the_code_with_the_order_ID()
         Ui.Run(Sub()
-                   Dim main = Lab.Main()
+                   Dim main = Lab.MainWindow()
                    Lab.Patient("0001")
                    main.boxOrderID.Text = "ORD5"
                    Ui.Fire(main.ckbx14, "Click")
@@ -109,7 +109,7 @@ Public Class ResultScreens2Tests
     <Fact>
     Public Sub IFOB_cancelled_unsaved_stays_unticked_then_saved_positive_is_exported()
         Ui.Run(Sub()
-                   Dim main = Lab.Main()
+                   Dim main = Lab.MainWindow()
                    Lab.Patient("0001")
                    Ui.Fire(main.ckbx24, "Click")
                    Ui.Forms.frmiFOB.btnCancel.PerformClick()

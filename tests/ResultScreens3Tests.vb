@@ -13,7 +13,7 @@ Public Class ResultScreens3Tests
     <Fact>
     Public Sub Pregnancy_positive_serum_is_kept_and_exported_with_its_specimen()
         Ui.Run(Sub()
-                   Dim main = Lab.Main()
+                   Dim main = Lab.MainWindow()
                    Lab.Patient("0001")
                    Ui.Fire(main.ckbx15, "Click")
                    Dim f = Ui.Forms.frmPregnancy
@@ -37,7 +37,7 @@ Public Class ResultScreens3Tests
     <Fact>
     Public Sub A1C_above_range_is_flagged_high_and_exported_with_units_and_range()
         Ui.Run(Sub()
-                   Dim main = Lab.Main()
+                   Dim main = Lab.MainWindow()
                    Lab.Patient("0001")
                    Ui.Fire(main.ckbx16, "Click")
                    Dim f = Ui.Forms.frmA1C
@@ -58,7 +58,7 @@ Public Class ResultScreens3Tests
     <Fact>
     Public Sub A1C_value_that_is_not_a_number_is_refused()
         Ui.Run(Sub()
-                   Dim main = Lab.Main()
+                   Dim main = Lab.MainWindow()
                    Ui.Fire(main.ckbx16, "Click")
                    Dim f = Ui.Forms.frmA1C
                    Dim letter As New KeyPressEventArgs("x"c)
@@ -76,7 +76,7 @@ Public Class ResultScreens3Tests
     <Fact>
     Public Sub BNP_writes_its_qualifier_before_the_value()
         Ui.Run(Sub()
-                   Dim main = Lab.Main()
+                   Dim main = Lab.MainWindow()
                    Lab.Patient("0001")
                    Ui.Fire(main.ckbx17, "Click")
                    Dim f = Ui.Forms.frmBNP
@@ -96,7 +96,7 @@ Public Class ResultScreens3Tests
     <Fact>
     Public Sub LDX_exports_only_the_values_entered_with_their_LOINC_codes()
         Ui.Run(Sub()
-                   Dim main = Lab.Main()
+                   Dim main = Lab.MainWindow()
                    Lab.Patient("0001")
                    Ui.Fire(main.ckbx20, "Click")
                    Dim f = Ui.Forms.frmCholestechLipidGlu
@@ -122,7 +122,7 @@ Public Class ResultScreens3Tests
     <Fact>
     Public Sub ALTAST_takes_the_code_of_the_ordered_lab_picked()
         Ui.Run(Sub()
-                   Dim main = Lab.Main()
+                   Dim main = Lab.MainWindow()
                    Lab.Patient("0001")
                    frmLabImporter.Settings(10, 0) = "LC9^LabCorp"
                    Ui.Fire(main.ckbx21, "Click")
