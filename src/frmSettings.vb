@@ -139,8 +139,9 @@ Public Class frmSettings
 
         'Save blank line instead of deleting line
         outFile.WriteLine("|")
-        ' This value is written on its own line with no leading marker.
-        outFile.WriteLine(frmLabImporter.Settings(7, 0))
+        ' This value is written on its own line with no leading marker; the trailing "|" keeps an
+        ' empty value from leaving a blank line, which the reader would skip.
+        outFile.WriteLine(frmLabImporter.Settings(7, 0) & "|")
 
         'Save HL7 Request File location
         outFile.WriteLine("8|" & frmLabImporter.Settings(8, 1) & "|" & frmLabImporter.Settings(8, 2) & "|" & _

@@ -106,14 +106,7 @@ Public Class HelperWindowsTests
                    Assert.False(main.ckbx5.Visible)
                    Assert.True(main.ckbx6.Visible)
 
-                   ' Restart in the same folder.
-                   For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                       f.Dispose()
-                   Next
-                   frmLabImporter.Settings = New String(10, 30) {}
-                   main = Ui.Forms.frmLabImporter
-                   main.Show()
-                   Ui.Pump()
+                   main = Lab.Restart()
                    Assert.False(main.ckbx5.Visible)
                    Assert.True(main.ckbx6.Visible)
 

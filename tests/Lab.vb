@@ -38,6 +38,17 @@ Module Lab
         window.ExitToolStripMenuItem.PerformClick()
     End Sub
 
+    ''' <summary>Closes every window and opens the main window again in the same folder.</summary>
+    Public Function Restart() As frmLabImporter
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            f.Dispose()
+        Next
+        frmLabImporter.Settings = New String(10, 30) {}
+        Ui.Forms.frmLabImporter.Show()
+        Ui.Pump()
+        Return Ui.Forms.frmLabImporter
+    End Function
+
     ''' <summary>Looks up a patient of Patients.txt by ID on the main window.</summary>
     Public Sub Patient(ByVal id As String)
         Ui.Forms.frmLabImporter.boxPatientID.Text = id

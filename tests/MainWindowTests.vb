@@ -8,8 +8,14 @@ Public Class MainWindowTests
                        Assert.True(File.Exists(name), name)
                    Next
                    Assert.True(Directory.Exists("TempFiles0"))
-                   Assert.True(Ui.Forms.frmCleanUp.Visible)
                    Assert.False(main.ckbx5.Visible)
+                   Dim c = Ui.Forms.frmCleanUp
+                   c.clbLabs.SetItemChecked(c.clbLabs.Items.IndexOf("Influenza A/B"), True)
+                   c.btnSave.PerformClick()
+                   main = Lab.Restart()
+                   Assert.True(main.ckbx5.Visible)
+                   main.rbtnManual.Checked = True
+                   Assert.Equal("UPIN", main.boxUPIN.Text)
                End Sub)
     End Sub
 
