@@ -37,10 +37,6 @@ Public Class frmPrintPreview
 
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         Dim Area As RectangleF = e.MarginBounds
-        ' Mono draws printed pages in points (1/72 inch), not in the 1/100 inch of MarginBounds.
-        If Type.GetType("Mono.Runtime") IsNot Nothing Then
-            Area = New RectangleF(Area.X * 0.72F, Area.Y * 0.72F, Area.Width * 0.72F, Area.Height * 0.72F)
-        End If
         Dim CharsFitted, LinesFilled As Integer
         e.Graphics.MeasureString(PrintText, boxPrintPreview.Font, Area.Size, StringFormat.GenericTypographic, CharsFitted, LinesFilled)
         e.Graphics.DrawString(PrintText, boxPrintPreview.Font, Brushes.Black, Area, StringFormat.GenericTypographic)

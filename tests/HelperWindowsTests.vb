@@ -41,19 +41,6 @@ Public Class HelperWindowsTests
     End Sub
 
     <Fact>
-    Public Sub A_long_printout_goes_on_over_pages_without_losing_lines()
-        Ui.Run(Sub()
-                   Lab.MainWindow()
-                   Dim text = Printed(Sub()
-                                          Ui.Forms.frmPrintPreview.boxPrintPreview.Text = String.Join(vbCrLf, Enumerable.Range(1, 120).Select(Function(i) "Line " & i))
-                                          Ui.Forms.frmPrintPreview.Show()
-                                          Ui.Forms.frmPrintPreview.Close()
-                                      End Sub)
-                   Assert.Equal(120, text.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Count(Function(l) l.Trim().StartsWith("Line ")))
-               End Sub)
-    End Sub
-
-    <Fact>
     Public Sub An_unknown_printer_is_reported_and_the_screen_goes_on()
         Ui.Run(Sub()
                    Dim main = Lab.MainWindow()

@@ -224,7 +224,7 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
-    Public Sub Trial_time_counts_down_and_expires()
+    Public Sub Trial_time_counts_down_continues_to_the_main_window_and_expires()
         Ui.Run(Sub()
                    Ui.NewFolder()
                    Dim start = Ui.Forms.frmStartup
@@ -232,7 +232,9 @@ Public Class MainWindowTests
                    start.Purchase = Today.AddDays(-3)
                    Ui.Forms.frmTrialTime.Show()
                    Assert.Equal("You have 11 days left in your trial.", Ui.Forms.frmTrialTime.lblText.Text)
-                   Ui.Forms.frmTrialTime.Close()
+                   frmLabImporter.Settings = New String(10, 30) {}
+                   Ui.Forms.frmTrialTime.btnContinue.PerformClick()
+                   Assert.True(Ui.Forms.frmLabImporter.Visible)
                    start.Purchase = Today.AddDays(-15)
                    Ui.Forms.frmTrialTime.Show()
                    Assert.False(Ui.Forms.frmTrialTime.btnContinue.Enabled)

@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class frmHCV
+Partial Class PositiveNegativeScreen
     Inherits System.Windows.Forms.Form
 
     'Form overrides dispose to clean up the component list.
@@ -94,7 +94,6 @@ Partial Class frmHCV
         Me.lblResult.Name = "lblResult"
         Me.lblResult.Size = New System.Drawing.Size(75, 21)
         Me.lblResult.TabIndex = 0
-        Me.lblResult.Text = "HCV"
         Me.lblResult.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'cbxResult
@@ -202,7 +201,7 @@ Partial Class frmHCV
         Me.btnPrintResult.Text = "Send Result to Default Printer"
         Me.btnPrintResult.UseVisualStyleBackColor = True
         '
-        'frmHCV
+        'PositiveNegativeScreen
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
@@ -221,9 +220,8 @@ Partial Class frmHCV
         Me.Controls.Add(Me.btnSave)
         Me.Controls.Add(Me.MenuStrip1)
         Me.MainMenuStrip = Me.MenuStrip1
-        Me.Name = "frmHCV"
+        Me.Name = "PositiveNegativeScreen"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "OraQuick® HCV"
         Me.MenuStrip1.ResumeLayout(False)
         Me.MenuStrip1.PerformLayout()
         Me.gbxComment.ResumeLayout(False)
