@@ -77,7 +77,6 @@ Public Class CustomLabTests
                    f.btnCancel.PerformClick()
                    Assert.True(main.ckbx29.Checked)
 
-                   Ui.Replies.Enqueue("Yes")
                    Dim hl7 = Lab.Export().SkipWhile(Function(l) Not l.StartsWith("OBR|")).ToArray()
                    Assert.Equal(8, hl7.Length)
                    Assert.StartsWith("OBR|1|", hl7(0))

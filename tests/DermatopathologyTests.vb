@@ -35,7 +35,6 @@ Public Class DermatopathologyTests
                    f.btnCancel.PerformClick()
                    Assert.True(main.ckbx28.Checked)
 
-                   Ui.Replies.Enqueue("Yes")
                    Dim hl7 = Lab.Export()
                    Dim obr = Array.FindIndex(hl7, Function(l) l.StartsWith("OBR|"))
                    Assert.Contains("|ORD55-7^Dermatopathology|", hl7(obr))
@@ -86,7 +85,6 @@ Public Class DermatopathologyTests
                    Ui.Fire(main.ckbx28, "Click")
                    Ui.Forms.frmDermatopathology.boxComment.Text = ""
                    Ui.Forms.frmDermatopathology.btnSave.PerformClick()
-                   Ui.Replies.Enqueue("Yes")
                    Dim hl7 = Lab.Export()
                    Assert.DoesNotContain(hl7, Function(l) l.Contains("old note"))
                    Assert.Contains("|88305^Dermatopathology|", hl7.Single(Function(l) l.StartsWith("OBR|")))

@@ -2,14 +2,6 @@
 ' reopened, the export.
 Public Class DrugScreen3Tests
 
-    ''' <summary>Exports (Yes to entering another result) and returns the lines from the iCup OBR on.</summary>
-    Private Function Group() As String()
-        Ui.Replies.Enqueue("Yes")
-        Dim hl7 = Lab.Export()
-        Dim start = Array.FindIndex(hl7, Function(l) l.StartsWith("OBR|") And l.Contains("^iCup Drug Screen|"))
-        Return hl7.Skip(start).TakeWhile(Function(l, i) i = 0 Or Not l.StartsWith("OBR|")).ToArray()
-    End Function
-
     <Fact>
     Public Sub Standard_cup_positive_negative_and_not_used_are_kept_and_exported()
         Ui.Run(Sub()
@@ -42,7 +34,7 @@ Public Class DrugScreen3Tests
                    f.btnCancel.PerformClick()
                    Assert.True(main.ckbx1.Checked)
 
-                   Dim obr = Group()
+                   Dim obr = Lab.Group("iCup Drug Screen")
                    Assert.Contains("|80305^iCup Drug Screen|", obr(0))
                    Assert.StartsWith("OBX|1|ST|01101^Specimen Validity||FAIL||Pass/Normal|A|", obr(1))
                    Assert.StartsWith("OBX|2|ST|01102^Amphetamine||POSITIVE||Negative|A|", obr(2))
@@ -95,7 +87,7 @@ Public Class DrugScreen3Tests
                    Assert.Equal("POSITIVE", f.cbxDrug0.Text)
                    f.btnCancel.PerformClick()
 
-                   Dim obr = Group()
+                   Dim obr = Lab.Group("iCup Drug Screen")
                    Assert.Equal(5, obr.Length)
                    Assert.StartsWith("OBX|1|ST|01101^Specimen Validity||PASS||Pass/Normal|N|", obr(1))
                    Assert.StartsWith("OBX|2|ST|19261-7^Amphetamine||POSITIVE||Negative|A|", obr(2))

@@ -30,7 +30,6 @@ Public Class DrugScreenTests
                    f.btnCancel.PerformClick()
                    Assert.True(main.ckbx0.Checked)
 
-                   Ui.Replies.Enqueue("Yes")
                    Dim hl7 = Lab.Export()
                    Assert.Contains(hl7, Function(l) l.StartsWith("OBR|1|") AndAlso l.Contains("|80305^Cassette Drug Screen|"))
                    Dim results = Obx(hl7)
@@ -78,7 +77,6 @@ Public Class DrugScreenTests
                    Ui.Fire(main.ckbx0, "Click")
                    Assert.True(Ui.Forms.frmDrugScreen1.rbtnCustom.Checked)
                    Ui.Forms.frmDrugScreen1.btnCancel.PerformClick()
-                   Ui.Replies.Enqueue("Yes")
                    Dim results = Obx(Lab.Export())
                    Assert.Equal({"OBX|1|ST|14314-9^Cocaine||POSITIVE||Negative|A", "OBX|2|ST|00102^xyz||NEGATIVE||Negative|N"}, results)
                End Sub)
@@ -111,7 +109,6 @@ Public Class DrugScreenTests
                    f.btnCancel.PerformClick()
                    Assert.True(main.ckbx2.Checked)
 
-                   Ui.Replies.Enqueue("Yes")
                    Dim hl7 = Lab.Export()
                    Assert.Contains(hl7, Function(l) l.StartsWith("OBR|1|") AndAlso l.Contains("|80305^Custom Drug Screen|"))
                    Assert.Equal({"OBX|1|ST|02101^ETG||POSITIVE||Negative|A", "OBX|2|ST|02102^FEN||NEGATIVE||Negative|N"}, Obx(hl7))

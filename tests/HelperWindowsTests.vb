@@ -142,7 +142,6 @@ Public Class HelperWindowsTests
                    Lab.Patient("0001")
                    Ui.Fire(main.ckbx5, "Click")
                    Ui.Forms.frmInfluenza.btnSave.PerformClick()
-                   Ui.Replies.Enqueue("Yes")
                    Dim before = Lab.Export()
                    Dim result = Directory.GetFiles(Lab.Results).Single()
                    ' As Load Lab Codes from File leaves them: code^name of each ordered lab.

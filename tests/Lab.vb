@@ -64,4 +64,11 @@ Module Lab
         Return File.ReadAllLines(made.Single())
     End Function
 
+    ''' <summary>Exports and returns the lines from the OBR of the given test name up to the next OBR.</summary>
+    Public Function Group(ByVal name As String) As String()
+        Dim hl7 = Export()
+        Dim start = Array.FindIndex(hl7, Function(l) l.StartsWith("OBR|") And l.Contains("^" & name & "|"))
+        Return hl7.Skip(start).TakeWhile(Function(l, i) i = 0 Or Not l.StartsWith("OBR|")).ToArray()
+    End Function
+
 End Module

@@ -1,15 +1,6 @@
 ' FSBG, H. pylori breath and blood tests, Strep A: an abnormal result saved, the screen reopened, the export.
 Public Class ResultScreens1Tests
 
-    ''' <summary>Exports (Yes to entering another result, so the program goes on) and returns the
-    ''' lines from the OBR of the given test name up to the next OBR.</summary>
-    Private Function Group(ByVal name As String) As String()
-        Ui.Replies.Enqueue("Yes")
-        Dim hl7 = Lab.Export()
-        Dim start = Array.FindIndex(hl7, Function(l) l.StartsWith("OBR|") And l.Contains("^" & name & "|"))
-        Return hl7.Skip(start).TakeWhile(Function(l, i) i = 0 Or Not l.StartsWith("OBR|")).ToArray()
-    End Function
-
     <Fact>
     Public Sub FSBG_high_non_fasting_glucose_is_kept_and_exported_against_its_range()
         Ui.Run(Sub()
@@ -29,7 +20,7 @@ Public Class ResultScreens1Tests
                    Assert.Equal("70-139", Ui.Forms.frmFSBG.lblRange.Text)
                    Ui.Forms.frmFSBG.btnCancel.PerformClick()
                    Assert.True(main.ckbx7.Checked)
-                   Dim obr = Group("Glucose")
+                   Dim obr = Lab.Group("Glucose")
                    Assert.Contains("|82962^Glucose|", obr(0))
                    Assert.Contains("|Whole Blood|", obr(0))
                    Assert.StartsWith("OBX|1|NM|2339-0^Glucose||155|mg/dL|70-139|H|", obr(1))
@@ -75,7 +66,7 @@ Public Class ResultScreens1Tests
                    Assert.Equal("250", Ui.Forms.frmHPylori1.boxResult.Text)
                    Assert.Equal("30", Ui.Forms.frmHPylori1.boxReading2.Text)
                    Ui.Forms.frmHPylori1.btnCancel.PerformClick()
-                   Dim obr = Group("H. pylori Breath Test")
+                   Dim obr = Lab.Group("H. pylori Breath Test")
                    Assert.Contains("|83013^H. pylori Breath Test|", obr(0))
                    Assert.StartsWith("OBX|1|NM|29891-9^H. pylori (DPM)||250|||H|", obr(1))
                    Assert.StartsWith("NTE|1|", obr(2))
@@ -103,7 +94,7 @@ Public Class ResultScreens1Tests
                    Assert.Equal("POSITIVE", Ui.Forms.frmHPylori2.cbxResult.Text)
                    Assert.Equal("HP2B", Ui.Forms.frmHPylori2.boxLot.Text)
                    Ui.Forms.frmHPylori2.btnCancel.PerformClick()
-                   Dim obr = Group("H. pylori")
+                   Dim obr = Lab.Group("H. pylori")
                    Assert.Contains("|86318^H. pylori|", obr(0))
                    Assert.StartsWith("OBX|1|ST|22310-7^H. pylori||POSITIVE|||A|", obr(1))
                    Assert.StartsWith("OBX|2|TX|0903^Lot/Exp. Date||Lot: HP2B - Exp. Date: 03/2028|", obr(2))
@@ -127,7 +118,7 @@ Public Class ResultScreens1Tests
                    Assert.Equal("POSITIVE", Ui.Forms.frmStrepA.cbxResult.Text)
                    Assert.Equal("SA1", Ui.Forms.frmStrepA.boxLabCode.Text)
                    Ui.Forms.frmStrepA.btnCancel.PerformClick()
-                   Dim obr = Group("Strep A")
+                   Dim obr = Lab.Group("Strep A")
                    Assert.Contains("|SA1^Strep A|", obr(0))
                    Assert.Contains("|Throat Swab|", obr(0))
                    Assert.StartsWith("OBX|1|ST|18481-2^Strep A||POSITIVE|||A|", obr(1))

@@ -1,15 +1,6 @@
 ' Mono, RSV, HCV, HIV and iFOB: a positive result saved, the screen reopened, the export.
 Public Class ResultScreens2Tests
 
-    ''' <summary>Exports (Yes to entering another result, so the program goes on) and returns the
-    ''' lines from the OBR of the given test name up to the next OBR.</summary>
-    Private Function Group(ByVal name As String) As String()
-        Ui.Replies.Enqueue("Yes")
-        Dim hl7 = Lab.Export()
-        Dim start = Array.FindIndex(hl7, Function(l) l.StartsWith("OBR|") And l.Contains("^" & name & "|"))
-        Return hl7.Skip(start).TakeWhile(Function(l, i) i = 0 Or Not l.StartsWith("OBR|")).ToArray()
-    End Function
-
     <Fact>
     Public Sub Mono_positive_is_kept_and_exported_with_the_default_code()
         Ui.Run(Sub()
@@ -29,7 +20,7 @@ Public Class ResultScreens2Tests
                    Assert.Equal("L1", Ui.Forms.frmMono.boxLot.Text)
                    Ui.Forms.frmMono.btnCancel.PerformClick()
                    Assert.True(main.ckbx11.Checked)
-                   Dim obr = Group("Mononucleosis")
+                   Dim obr = Lab.Group("Mononucleosis")
                    Assert.StartsWith("OBR|1|", obr(0))
                    Assert.Contains("|86308^Mononucleosis|", obr(0))
                    Assert.StartsWith("OBX|1|ST|69420-8^MONO||POSITIVE|||A|", obr(1))
@@ -54,7 +45,7 @@ Public Class ResultScreens2Tests
                    Assert.Equal("Nasal Wash", Ui.Forms.frmRSV.cbxSpecimen.Text)
                    Assert.Equal("RSV77", Ui.Forms.frmRSV.boxLabCode.Text)
                    Ui.Forms.frmRSV.btnCancel.PerformClick()
-                   Dim obr = Group("RSV")
+                   Dim obr = Lab.Group("RSV")
                    Assert.Contains("|RSV77^RSV|", obr(0))
                    Assert.Contains("|Nasal Wash|", obr(0))
                    Assert.StartsWith("OBX|1|ST|1201^RSV||POSITIVE|||A|", obr(1))
@@ -78,7 +69,7 @@ Public Class ResultScreens2Tests
                    Assert.Equal("POSITIVE", Ui.Forms.frmHCV.cbxResult.Text)
                    Assert.Equal("LabCorp", Ui.Forms.frmHCV.boxLabName.Text)
                    Ui.Forms.frmHCV.btnCancel.PerformClick()
-                   Dim obr = Group("Hepatitis C")
+                   Dim obr = Lab.Group("Hepatitis C")
                    Assert.Contains("|LC9^Hepatitis C|", obr(0))
                    Assert.StartsWith("OBX|1|ST|13955-0^HCV ANTIBODY||POSITIVE|||A|", obr(1))
                End Sub)
@@ -100,7 +91,7 @@ Public Class ResultScreens2Tests
                    Assert.Equal("POSITIVE", Ui.Forms.frmHIV.cbxResult.Text)
                    Assert.Equal("ORD5-7", Ui.Forms.frmHIV.boxLabCode.Text)
                    Ui.Forms.frmHIV.btnCancel.PerformClick()
-                   Dim obr = Group("HIV 1/2")
+                   Dim obr = Lab.Group("HIV 1/2")
                    Assert.Contains("|ORD5-7^HIV 1/2|", obr(0))
                    Assert.StartsWith("OBX|1|ST|49580-4^HIV 1/2 ANTIBODY||POSITIVE|||A|", obr(1))
                End Sub)
@@ -122,7 +113,7 @@ Public Class ResultScreens2Tests
                    Ui.Fire(main.ckbx24, "Click")
                    Assert.Equal("POSITIVE", Ui.Forms.frmiFOB.cbxResult.Text)
                    Ui.Forms.frmiFOB.btnCancel.PerformClick()
-                   Dim obr = Group("iFOB")
+                   Dim obr = Lab.Group("iFOB")
                    Assert.Contains("|82274^iFOB|", obr(0))
                    Assert.Contains("|Stool|", obr(0))
                    Assert.StartsWith("OBX|1|ST|29771-3^iFOB||POSITIVE|||A|", obr(1))

@@ -1,15 +1,6 @@
 ' Pregnancy, A1C, BNP, LDX lipids and ALT/AST: an abnormal result saved, the screen reopened, the export.
 Public Class ResultScreens3Tests
 
-    ''' <summary>Exports (Yes to entering another result, so the program goes on) and returns the
-    ''' lines from the OBR of the given test name up to the next OBR.</summary>
-    Private Function Group(ByVal name As String) As String()
-        Ui.Replies.Enqueue("Yes")
-        Dim hl7 = Lab.Export()
-        Dim start = Array.FindIndex(hl7, Function(l) l.StartsWith("OBR|") And l.Contains("^" & name & "|"))
-        Return hl7.Skip(start).TakeWhile(Function(l, i) i = 0 Or Not l.StartsWith("OBR|")).ToArray()
-    End Function
-
     <Fact>
     Public Sub Pregnancy_positive_serum_is_kept_and_exported_with_its_specimen()
         Ui.Run(Sub()
@@ -27,7 +18,7 @@ Public Class ResultScreens3Tests
                    Assert.Equal("Serum", Ui.Forms.frmPregnancy.cbxSpecimen.Text)
                    Ui.Forms.frmPregnancy.btnCancel.PerformClick()
                    Assert.True(main.ckbx15.Checked)
-                   Dim obr = Group("hCG Pregnancy")
+                   Dim obr = Lab.Group("hCG Pregnancy")
                    Assert.Contains("|81025^hCG Pregnancy|", obr(0))
                    Assert.Contains("|Serum|", obr(0))
                    Assert.StartsWith("OBX|1|ST|2118-8^hCG||POSITIVE|||A|", obr(1))
@@ -48,7 +39,7 @@ Public Class ResultScreens3Tests
                    Ui.Fire(main.ckbx16, "Click")
                    Assert.Equal("7.2", Ui.Forms.frmA1C.boxA1C.Text)
                    Ui.Forms.frmA1C.btnCancel.PerformClick()
-                   Dim obr = Group("Hemoglobin A1c")
+                   Dim obr = Lab.Group("Hemoglobin A1c")
                    Assert.Contains("|83036^Hemoglobin A1c|", obr(0))
                    Assert.StartsWith("OBX|1|NM|4548-4^Hemoglobin A1c||7.2|%|4.0-5.6|H|", obr(1))
                    Assert.StartsWith("OBX|2|TX|1603^Lot/Exp. Date||Lot: A7 - Exp. Date: 01/2028|", obr(2))
@@ -87,7 +78,7 @@ Public Class ResultScreens3Tests
                    Assert.Equal(">", Ui.Forms.frmBNP.cbxQualifier.Text)
                    Assert.Equal("5000", Ui.Forms.frmBNP.boxBNP.Text)
                    Ui.Forms.frmBNP.btnCancel.PerformClick()
-                   Dim obr = Group("B-type Natriuretic Peptide")
+                   Dim obr = Lab.Group("B-type Natriuretic Peptide")
                    Assert.Contains("|83880^B-type Natriuretic Peptide|", obr(0))
                    Assert.StartsWith("OBX|1|NM|42637-9^BNP||>5000|pg/mL|>100|H|", obr(1))
                End Sub)
@@ -110,7 +101,7 @@ Public Class ResultScreens3Tests
                    Assert.Equal({"TC-HDL-GLU", "240", "35", "", "88"}, {Ui.Forms.frmCholestechLipidGlu.cbxPanel.Text, Ui.Forms.frmCholestechLipidGlu.boxTC.Text,
                                 Ui.Forms.frmCholestechLipidGlu.boxHDL.Text, Ui.Forms.frmCholestechLipidGlu.boxTRG.Text, Ui.Forms.frmCholestechLipidGlu.boxGLU.Text})
                    Ui.Forms.frmCholestechLipidGlu.btnCancel.PerformClick()
-                   Dim obr = Group("TC-HDL-GLU")
+                   Dim obr = Lab.Group("TC-HDL-GLU")
                    Assert.Contains("|80061^TC-HDL-GLU|", obr(0))
                    Assert.StartsWith("OBX|1|ST|2093-3^Total Cholesterol||240|||H|", obr(1))
                    Assert.StartsWith("OBX|2|ST|2085-9^HDL||35|||L|", obr(2))
@@ -134,7 +125,7 @@ Public Class ResultScreens3Tests
                    Ui.Fire(main.ckbx21, "Click")
                    Assert.Equal({"80", "30", "LC9"}, {Ui.Forms.frmALTAST.boxALT.Text, Ui.Forms.frmALTAST.boxAST.Text, Ui.Forms.frmALTAST.boxLabCode.Text})
                    Ui.Forms.frmALTAST.btnCancel.PerformClick()
-                   Dim obr = Group("ALT/AST")
+                   Dim obr = Lab.Group("ALT/AST")
                    Assert.Contains("|LC9^ALT/AST|", obr(0))
                    Assert.StartsWith("OBX|1|NM|1742-6^ALT||80|||H|", obr(1))
                    Assert.StartsWith("OBX|2|NM|1920-8^AST||30|||N|", obr(2))
