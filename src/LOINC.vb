@@ -1,5 +1,5 @@
 ''' <summary>
-''' LOINC helpers for the custom drug screen setup forms (frmCustomCassette, frmCustomiCup, frmCustom).
+''' LOINC helpers for the custom cassette and cup setups (frmCustomCassette, frmCustomiCup) and Custom Labs (frmCustom).
 ''' </summary>
 Module LOINC
 

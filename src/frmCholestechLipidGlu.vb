@@ -151,7 +151,7 @@ Public Class frmCholestechLipidGlu
             If box.Text <> "" Then Entered = True
         Next
         If Entered = False Then
-            MsgBox("Please enter all values.")
+            MsgBox("Please enter at least one value.")
             Exit Sub
         End If
         If System.IO.File.Exists("TempFiles" & frmLabImporter.Instance & "/Lipid1.tmp") = True Then

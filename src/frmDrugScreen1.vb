@@ -2,7 +2,6 @@ Public Class frmDrugScreen1
 
     ' Standard cassette: the short names are shown on the screen, the long names go into the file.
     Dim StdShort() As String = {"AMP", "BAR", "BZO", "BUP", "COC", "MDMA", "MET", "MOP", "MTD", "OXY", "PCP", "THC"}
-    Dim StdLong() As String = {"Amphetamine", "Barbiturates", "Benzodiazepines", "Buprenorphine", "Cocaine", "Ecstasy (MDMA)", "Methamphetamine", "Morphine", "Methadone", "Oxycodone", "Phencyclidine", "Marijuana (THC)"}
 
     ' Name written to the file and result ID of each row: the custom cassette's LOINC code, empty
     ' for the standard cassette (the export then generates one).
@@ -86,7 +85,7 @@ Public Class frmDrugScreen1
     ''' </summary>
     Sub UpdateStandard()
         For i As Integer = 0 To 11
-            SetDrug(i, StdShort(i), StdLong(i), "")
+            SetDrug(i, StdShort(i), AutoLongDrugName(StdShort(i)), "")
         Next
     End Sub
 
@@ -112,8 +111,10 @@ Public Class frmDrugScreen1
         currentRow = Nothing
     End Sub
 
-    ' A row without a name has no drug on the cassette: it is locked to NOT USED.
+    ' A row without a name has no drug on the cassette: it is locked to NOT USED. A row that
+    ' comes onto the cassette starts NEGATIVE again.
     Sub SetDrug(i As Integer, ShortName As String, LongName As String, ID As String)
+        If DrugLabel(i).Text = "" And ShortName <> "" Then DrugBox(i).SelectedIndex = 1
         DrugLabel(i).Text = ShortName
         If LongName = "" Then
             DrugName(i) = ShortName

@@ -4,7 +4,6 @@ Public Class frmDrugScreen3
 
     ' Standard cup: the short names are shown on the screen, the long names go into the file.
     Dim StdShort() As String = {"AMP", "BAR", "BUP", "BZO", "COC", "EDDP", "FEN", "MDMA", "MET", "MOP", "MTD", "OPI", "OXY", "PCP", "PPX", "TCA", "THC", "TRA"}
-    Dim StdLong() As String = {"Amphetamine", "Barbiturates", "Buprenorphine", "Benzodiazepines", "Cocaine", "Methadone Metabolite (EDDP)", "Fentanyl", "Ecstasy (MDMA)", "Methamphetamine", "Morphine", "Methadone", "Opiates", "Oxycodone", "Phencyclidine", "Propoxyphene", "Tricyclic Antidepressants", "Marijuana (THC)", "Tramadol"}
     Dim StdAdulterant() As String = {"Creatinine", "Nitrite", "pH", "Specific Gravity", "Oxidants"}
 
     ' Name written to the file and result ID of each row: the custom cup's LOINC code, empty for
@@ -107,7 +106,7 @@ Public Class frmDrugScreen3
     ''' </summary>
     Sub UpdateStandard()
         For i As Integer = 0 To 17
-            SetDrug(i, StdShort(i), StdLong(i), "")
+            SetDrug(i, StdShort(i), AutoLongDrugName(StdShort(i)), "")
         Next
         For i As Integer = 0 To 4
             SetAdulterant(i, StdAdulterant(i), "")
@@ -140,8 +139,10 @@ Public Class frmDrugScreen3
         currentRow = Nothing
     End Sub
 
-    ' A row without a name has no drug on the cup: it is locked to NOT USED.
+    ' A row without a name has no drug on the cup: it is locked to NOT USED. A row that comes
+    ' onto the cup starts NEGATIVE (an adulterant NORMAL) again.
     Sub SetDrug(i As Integer, ShortName As String, LongName As String, ID As String)
+        If DrugLabel(i).Text = "" And ShortName <> "" Then DrugBox(i).SelectedIndex = 1
         DrugLabel(i).Text = ShortName
         If LongName = "" Then
             DrugName(i) = ShortName
@@ -154,6 +155,7 @@ Public Class frmDrugScreen3
     End Sub
 
     Sub SetAdulterant(i As Integer, Name As String, ID As String)
+        If ALabel(i).Text = "" And Name <> "" Then ABox(i).SelectedIndex = 0
         ALabel(i).Text = Name
         AName(i) = Name
         AID(i) = ID

@@ -85,6 +85,8 @@ Public Class DrugScreen3Tests
                    Assert.True(f.rbtnCustom.Checked)
                    Assert.Equal("ZZZ", f.lblDrug1.Text)
                    Assert.Equal("POSITIVE", f.cbxDrug0.Text)
+                   f.rbtnStandard.Checked = True
+                   Assert.Equal({"NEGATIVE", "NORMAL"}, {f.cbxDrug2.Text, f.cbxA1.Text})
                    f.btnCancel.PerformClick()
 
                    Dim obr = Lab.Group("iCup Drug Screen")

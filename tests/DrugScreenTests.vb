@@ -76,6 +76,9 @@ Public Class DrugScreenTests
 
                    Ui.Fire(main.ckbx0, "Click")
                    Assert.True(Ui.Forms.frmDrugScreen1.rbtnCustom.Checked)
+                   ' Back on the standard cassette, the rows the custom one lacked are NEGATIVE again.
+                   Ui.Forms.frmDrugScreen1.rbtnStandard.Checked = True
+                   Assert.Equal("NEGATIVE", Ui.Forms.frmDrugScreen1.cbxDrug2.Text)
                    Ui.Forms.frmDrugScreen1.btnCancel.PerformClick()
                    Dim results = Obx(Lab.Export())
                    Assert.Equal({"OBX|1|ST|14314-9^Cocaine||POSITIVE||Negative|A", "OBX|2|ST|00102^xyz||NEGATIVE||Negative|N"}, results)

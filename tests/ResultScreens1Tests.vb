@@ -106,7 +106,7 @@ Public Class ResultScreens1Tests
         Ui.Run(Sub()
                    Dim main = Lab.MainWindow()
                    Lab.Patient("0001")
-                   frmLabImporter.Settings(10, 0) = "SA1^Quest"
+                   frmLabImporter.Settings(10, 0) = "SA1^City Lab"
                    Ui.Fire(main.ckbx10, "Click")
                    Dim f = Ui.Forms.frmStrepA
                    f.boxLabName.SelectedIndex = 0

@@ -58,7 +58,7 @@ Public Class ResultScreens2Tests
         Ui.Run(Sub()
                    Dim main = Lab.MainWindow()
                    Lab.Patient("0001")
-                   frmLabImporter.Settings(10, 0) = "LC9^LabCorp"
+                   frmLabImporter.Settings(10, 0) = "LC9^County Lab"
                    Ui.Fire(main.ckbx13, "Click")
                    Dim f = Ui.Forms.frmHCV
                    f.boxLabName.SelectedIndex = 0
@@ -67,7 +67,7 @@ Public Class ResultScreens2Tests
                    f.btnSave.PerformClick()
                    Ui.Fire(main.ckbx13, "Click")
                    Assert.Equal("POSITIVE", Ui.Forms.frmHCV.cbxResult.Text)
-                   Assert.Equal("LabCorp", Ui.Forms.frmHCV.boxLabName.Text)
+                   Assert.Equal("County Lab", Ui.Forms.frmHCV.boxLabName.Text)
                    Ui.Forms.frmHCV.btnCancel.PerformClick()
                    Dim obr = Lab.Group("Hepatitis C")
                    Assert.Contains("|LC9^Hepatitis C|", obr(0))

@@ -115,7 +115,7 @@ Public Class ResultScreens3Tests
         Ui.Run(Sub()
                    Dim main = Lab.MainWindow()
                    Lab.Patient("0001")
-                   frmLabImporter.Settings(10, 0) = "LC9^LabCorp"
+                   frmLabImporter.Settings(10, 0) = "LC9^County Lab"
                    Ui.Fire(main.ckbx21, "Click")
                    Dim f = Ui.Forms.frmALTAST
                    f.boxLabName.SelectedIndex = 0

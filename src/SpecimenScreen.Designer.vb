@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class frmRSV
+Partial Class SpecimenScreen
     Inherits System.Windows.Forms.Form
 
     'Form overrides dispose to clean up the component list.
@@ -96,7 +96,6 @@ Partial Class frmRSV
         Me.lblResult.Name = "lblResult"
         Me.lblResult.Size = New System.Drawing.Size(75, 21)
         Me.lblResult.TabIndex = 0
-        Me.lblResult.Text = "RSV"
         Me.lblResult.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'cbxResult
@@ -121,7 +120,6 @@ Partial Class frmRSV
         '
         Me.cbxSpecimen.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cbxSpecimen.FormattingEnabled = True
-        Me.cbxSpecimen.Items.AddRange(New Object() {"Nasopharyngeal Swab", "Nasopharyngeal Aspirate", "Nasal Wash"})
         Me.cbxSpecimen.Location = New System.Drawing.Point(66, 247)
         Me.cbxSpecimen.Name = "cbxSpecimen"
         Me.cbxSpecimen.Size = New System.Drawing.Size(140, 21)
@@ -223,7 +221,7 @@ Partial Class frmRSV
         Me.btnPrintResult.Text = "Send Result to Default Printer"
         Me.btnPrintResult.UseVisualStyleBackColor = True
         '
-        'frmRSV
+        'SpecimenScreen
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
@@ -244,9 +242,8 @@ Partial Class frmRSV
         Me.Controls.Add(Me.btnSave)
         Me.Controls.Add(Me.MenuStrip1)
         Me.MainMenuStrip = Me.MenuStrip1
-        Me.Name = "frmRSV"
+        Me.Name = "SpecimenScreen"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "Clearview® RSV"
         Me.MenuStrip1.ResumeLayout(False)
         Me.MenuStrip1.PerformLayout()
         Me.gbxComment.ResumeLayout(False)
