@@ -24,7 +24,7 @@ Public Class HelperWindowsTests
     End Function
 
     <Fact>
-    Public Sub Print_Result_on_Influenza_comes_out_as_a_PDF_with_the_result()
+    Public Sub Print_Result_on_Influenza_comes_out_as_a_PDF_and_About_asks_for_the_insert()
         Ui.Run(Sub()
                    Dim main = Lab.MainWindow()
                    Lab.Patient("0001")
@@ -37,6 +37,8 @@ Public Class HelperWindowsTests
                    Assert.Contains("Influenza B: NEGATIVE", text)
                    Assert.Empty(Ui.Seen)
                    Assert.True(f.Visible)
+                   f.AboutToolStripMenuItem.PerformClick()
+                   Assert.Equal("File Not Found - Influenza.pdf", Ui.Seen.Single().Split("|"c)(0))
                End Sub)
     End Sub
 
