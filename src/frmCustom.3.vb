@@ -292,6 +292,10 @@ Partial Public Class frmCustom
     Private Sub lnkGetLabs_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles lnkGetLabs.LinkClicked
         System.Diagnostics.Process.Start("http://www.labsoftware.example/LabImporterPro/CustomLabs")
     End Sub
+
+    Private Sub lnkLOINC_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles lnkLOINC.LinkClicked
+        Process.Start("http://downloads.example/LabImporterPro/LOINC_Top_2000.pdf")
+    End Sub
 #End Region
 
 #Region "Results"

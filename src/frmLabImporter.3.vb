@@ -222,9 +222,9 @@ Partial Public Class frmLabImporter
 
             If exists Then
 
-                ' When the ID is found, AllSet keeps whatever value it had. Only an absent ID sets
-                ' it True.
+                ' The entry is complete (this runs only then), so the export reports the duplicate.
                 Duplicate = True
+                AllSet = True
 
                 boxPatientID.Select()
 

@@ -5,8 +5,8 @@ Partial Public Class frmLabImporter
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Validates the form, optionally appends the patient to Patients.txt, then writes one HL7 ORU
-    ''' file. The file holds MSH, PID and ORC segments, followed by an OBR group for each checked
+    ''' Validates the form, writes one HL7 ORU file, then optionally appends the patient to
+    ''' Patients.txt. The HL7 file holds MSH, PID and ORC segments, followed by an OBR group for each checked
     ''' test whose temp file exists. The temp files are read by fixed row position, so each block
     ''' below depends on the exact row layout its entry screen wrote.
     ''' </summary>
@@ -40,25 +40,15 @@ Partial Public Class frmLabImporter
         PGender = boxGender.Text.Substring(0, 1)
         ' UPIN^LastName. It is reused in ORC-12 and in every OBR-16.
         Provider = boxUPIN.Text & "^" & boxProviderLast.Text
-        If rbtnManual.Checked = True And AllSet = True And ckbxMultiFunction.Checked = True Then
-            ' The patient row is appended before the destination, duplicate and lab-selection
-            ' checks below. It is therefore written even if the export then stops at one of those
-            ' messages. The path is relative to the working directory.
-            Dim sw As New IO.StreamWriter("Patients.txt", True)
-            ' Eight pipe-delimited fields with a trailing pipe. A | inside any box adds a field to
-            ' the row.
-            sw.WriteLine(boxPatientID.Text & "|" & boxFName.Text & "|" & boxLName.Text & "|" & boxGender.Text & "|" & boxDOB.Text & "|" & boxUPIN.Text & "|" & boxProviderLast.Text & "|" & boxProviderFirst.Text & "|")
-            sw.Close()
-        End If
         ' Only the first failing check in this chain is reported. The folder text is joined
         ' straight to the file name at the StreamWriter, so it has to end with a path separator.
         If Settings(0, 0) = "" Or Not Directory.Exists(Settings(0, 0)) Then
             MsgBox("Please select a valid destination for the HL7 files", MsgBoxStyle.OkOnly, "Location Not Properly Set")
             frmSettings.Show()
-        ElseIf Duplicate = True Then
-            MsgBox("This Patient ID exists in the Patients.txt file." & vbCrLf & vbCrLf & "Use the Patients.txt method to lookup this Patient ID or" & vbCrLf & "uncheck Add This Patient to the Patients.txt file box", MsgBoxStyle.OkOnly, "Duplicate Patient ID")
         ElseIf AllSet = False Then
             MsgBox("Please check patient and provider information", MsgBoxStyle.OkOnly, "Missing or Incorrect Information")
+        ElseIf Duplicate = True Then
+            MsgBox("This Patient ID exists in the Patients.txt file." & vbCrLf & vbCrLf & "Use the Patients.txt method to lookup this Patient ID or" & vbCrLf & "uncheck Add This Patient to the Patients.txt file box", MsgBoxStyle.OkOnly, "Duplicate Patient ID")
         ElseIf boxPatientID.Text = "" Or boxFName.Text = "FIRST NAME" Then
             MsgBox("Please enter a patient ID and click Lookup ID", MsgBoxStyle.OkOnly, "No ID Selected")
             boxPatientID.Select()
@@ -1563,6 +1553,15 @@ Partial Public Class frmLabImporter
 
             ' The file is created at the StreamWriter above and is only complete after this Close.
             sw.Close()
+            If rbtnManual.Checked = True And AllSet = True And ckbxMultiFunction.Checked = True Then
+                ' The patient row is appended only here, once the export goes ahead, so a refused
+                ' export adds nothing. The path is relative to the working directory.
+                sw = New IO.StreamWriter("Patients.txt", True)
+                ' Eight pipe-delimited fields with a trailing pipe. A | inside any box adds a field to
+                ' the row.
+                sw.WriteLine(boxPatientID.Text & "|" & boxFName.Text & "|" & boxLName.Text & "|" & boxGender.Text & "|" & boxDOB.Text & "|" & boxUPIN.Text & "|" & boxProviderLast.Text & "|" & boxProviderFirst.Text & "|")
+                sw.Close()
+            End If
             If MsgBox("Results Exported.  Enter another lab result?", MsgBoxStyle.YesNo, "Finished?") = MsgBoxResult.Yes Then
                 ' This branch leaves the temp folder in place.
                 StartOver()

@@ -3,6 +3,8 @@ Module Lab
 
     ''' <summary>The result folder that MainWindow writes into the settings.</summary>
     Public Results As String
+    ''' <summary>The stubs folder of this checkout (the tests run from tests/bin/Debug/net48).</summary>
+    Public ReadOnly Stubs As String = Path.GetFullPath(Path.Combine(Path.GetDirectoryName(GetType(Lab).Assembly.Location), "..", "..", "..", "..", "stubs"))
 
     ''' <summary>
     ''' Opens the main window in a new folder, as the licence check does once it has passed. With
@@ -28,9 +30,20 @@ Module Lab
     ''' <summary>
     ''' The test assembly run as a program (by Exit_saves_the_settings_and_removes_the_temp_folder):
     ''' opens the main window, prints its folder, changes a setting and clicks Exit, which ends
-    ''' the process.
+    ''' the process. With an argument (by Check_for_Update_asks_the_update_server_and_About): Check
+    ''' for Update, prints the update window's text, then Quit and Download, which ends the process;
+    ''' the messages it showed are printed then.
     ''' </summary>
-    Sub Main()
+    Sub Main(ByVal args() As String)
+        If args.Length > 0 Then
+            AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() Console.WriteLine(String.Join(vbLf, Ui.Seen))
+            Ui.Run(Sub()
+                       MainWindow().CheckForUpdateToolStripMenuItem.PerformClick()
+                       Console.WriteLine(Ui.Forms.frmUpdate.lblText.Text)
+                       Ui.Forms.frmUpdate.btnDownload.PerformClick()
+                   End Sub)
+            Return
+        End If
         Dim window = MainWindow()
         Console.WriteLine(Environment.CurrentDirectory)
         Console.Out.Flush()
@@ -53,6 +66,18 @@ Module Lab
     Public Sub Patient(ByVal id As String)
         Ui.Forms.frmLabImporter.boxPatientID.Text = id
         Ui.Forms.frmLabImporter.btnLookupID.PerformClick()
+    End Sub
+
+    ''' <summary>Types a patient and a provider into the main window's manual entry.</summary>
+    Public Sub Manual(ByVal id As String, ByVal last As String)
+        Dim main = Ui.Forms.frmLabImporter
+        main.rbtnManual.Checked = True
+        main.boxPatientID.Text = id
+        main.boxFName.Text = "ANN"
+        main.boxLName.Text = last
+        main.boxProviderLast.Text = "DOE"
+        main.boxProviderFirst.Text = "JO"
+        main.boxUPIN.Text = "U999"
     End Sub
 
     ''' <summary>Clicks Export on the main window; returns the lines of the HL7 file it wrote, or Nothing.</summary>

@@ -50,27 +50,38 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
-    Public Sub Manual_entry_is_checked_added_to_Patients_txt_and_a_duplicate_refused()
+    Public Sub Manual_entry_is_checked_a_duplicate_refused_and_the_patient_added_once_when_written()
         Ui.Run(Sub()
                    Dim main = Lab.MainWindow()
                    main.rbtnManual.Checked = True
                    Assert.Equal(Drawing.Color.Yellow, main.boxFName.BackColor)
-                   main.boxPatientID.Text = "0001"
-                   main.boxFName.Text = "ANN"
-                   main.boxLName.Text = "LEE"
-                   main.boxProviderLast.Text = "DOE"
-                   main.boxProviderFirst.Text = "JO"
-                   main.boxUPIN.Text = "U999"
+                   Lab.Manual("0001", "LEE")
                    Assert.Equal(Drawing.Color.White, main.boxFName.BackColor)
                    File.WriteAllText("TempFiles0/Influenza.tmp", "|||87804" & vbLf & "INFLUENZA A|POSITIVE|A" & vbLf & "INFLUENZA B|NEGATIVE|N" & vbLf & "Comment|")
                    main.ckbx5.Checked = True
                    Assert.Null(Lab.Export())
                    Assert.StartsWith("Duplicate Patient ID|", Ui.Seen.Last())
                    main.boxPatientID.Text = "0107"
+                   main.ckbx5.Checked = False
+                   Lab.Export()
+                   Assert.StartsWith("No Labs Checked|", Ui.Seen.Last())
+                   Assert.Equal(2, File.ReadAllLines("Patients.txt").Length)
+                   main.ckbx5.Checked = True
                    Dim hl7 = Lab.Export()
                    Assert.StartsWith("PID|1|0107|0107||LEE^ANN|", hl7(1))
                    Assert.Contains("|U999^DOE^^^^^^^U", hl7(2))
-                   Assert.StartsWith("0107|ANN|LEE|", File.ReadAllLines("Patients.txt").Last())
+                   Assert.Single(File.ReadAllLines("Patients.txt"), Function(l) l.StartsWith("0107|ANN|LEE|"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Manual_entry_missing_a_field_is_told_so_not_taken_for_a_duplicate()
+        Ui.Run(Sub()
+                   Dim main = Lab.MainWindow()
+                   Lab.Manual("0107", "")
+                   Assert.Equal(Drawing.Color.Yellow, main.boxLName.BackColor)
+                   Lab.Export()
+                   Assert.Equal("Missing or Incorrect Information|Please check patient and provider information", Ui.Seen.Single())
                End Sub)
     End Sub
 
@@ -185,20 +196,35 @@ Public Class MainWindowTests
                End Sub)
     End Sub
 
+    ''' <summary>Starts the update server stand-in, stubs/updates.sh, or stops it with "stop".</summary>
+    Private Sub Updates(Optional ByVal action As String = "")
+        Process.Start("bash", Path.Combine(Lab.Stubs, "updates.sh") & " " & action).WaitForExit()
+    End Sub
+
     <Fact>
-    Public Sub Check_for_Update_and_About()
-        Ui.Run(Sub()
-                   Dim main = Lab.MainWindow()
-                   main.CheckForUpdateToolStripMenuItem.PerformClick()
-                   Assert.Equal("You have the most recent version.", Ui.Forms.frmUpdate.lblText.Text)
-                   Ui.Forms.frmUpdate.Close()
-                   File.WriteAllText("Program.version", "01-01-2030")
-                   main.CheckForUpdateToolStripMenuItem.PerformClick()
-                   Assert.Equal("There is a new version available.", Ui.Forms.frmUpdate.lblText.Text)
-                   Assert.True(Ui.Forms.frmUpdate.btnDownload.Visible)
-                   main.AboutToolStripMenuItem.PerformClick()
-                   Assert.StartsWith("About Lab Importer Pro|Lab Importer Pro - Build: 05-06-2016", Ui.Seen.Last())
-               End Sub)
+    Public Sub Check_for_Update_asks_the_update_server_and_About()
+        Dim served = Path.Combine(Lab.Stubs, "updates", "LabImporterPro", "Program.version")
+        Dim newer = File.ReadAllText(served)
+        Updates()
+        Try
+            Dim run As New ProcessStartInfo("mono", """" & GetType(Lab).Assembly.Location & """ update") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+            Dim child = Process.Start(run)
+            Assert.True(child.WaitForExit(60000))
+            Dim output = child.StandardOutput.ReadToEnd()
+            Assert.StartsWith("There is a new version available." & vbLf, output)
+            Assert.Contains("Updater Missing|The Lab Importer Pro updater is missing.", output)
+            File.WriteAllText(served, "05-06-2016")
+            Ui.Run(Sub()
+                       Dim main = Lab.MainWindow()
+                       main.CheckForUpdateToolStripMenuItem.PerformClick()
+                       Assert.Equal("You have the most recent version.", Ui.Forms.frmUpdate.lblText.Text)
+                       main.AboutToolStripMenuItem.PerformClick()
+                       Assert.StartsWith("About Lab Importer Pro|Lab Importer Pro - Build: 05-06-2016", Ui.Seen.Last())
+                   End Sub)
+        Finally
+            File.WriteAllText(served, newer)
+            Updates("stop")
+        End Try
     End Sub
 
     <Fact>
