@@ -108,7 +108,7 @@ Public MustInherit Class SpecimenScreen
     End Sub
 
     Private Sub boxLabName_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles boxLabName.SelectedIndexChanged
-        Dim LabInfo As String() = Split(frmLabImporter.Settings(10, boxLabName.SelectedIndex), "^")
+        Dim LabInfo As String() = Split(frmLabImporter.OrderedLab(boxLabName.SelectedIndex), "^")
         boxLabCode.Text = LabInfo(0)
         Erase LabInfo
     End Sub
@@ -144,7 +144,7 @@ Public MustInherit Class SpecimenScreen
         Dim File1 As New System.IO.StreamWriter(TempFile())
         File1.WriteLine(boxLot.Text & "|" & boxExp.Text)
         File1.WriteLine(ResultName & "|" & cbxResult.Text & "|" & Result)
-        File1.WriteLine("Comment|" & boxComment.Text)
+        File1.WriteLine("Comment|" & frmLabImporter.OneLine(boxComment.Text))
         File1.WriteLine(boxLabCode.Text & "|" & TestName & "|" & boxLabName.Text & "|" & cbxSpecimen.Text)
         File1.Close()
 

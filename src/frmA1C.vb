@@ -59,7 +59,7 @@ Public Class frmA1C
     End Sub
 
     Private Sub boxLabName_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles boxLabName.SelectedIndexChanged
-        Dim LabInfo As String() = Split(frmLabImporter.Settings(10, boxLabName.SelectedIndex), "^")
+        Dim LabInfo As String() = Split(frmLabImporter.OrderedLab(boxLabName.SelectedIndex), "^")
         boxLabCode.Text = LabInfo(0)
         Erase LabInfo
     End Sub
@@ -124,7 +124,7 @@ Public Class frmA1C
         File1.WriteLine(boxLot.Text & "|" & boxExp.Text & "|" & boxLabName.Text & "|" & boxLabCode.Text)
         ' The export also uses this name as the OBR-4 test name.
         File1.WriteLine("Hemoglobin A1c|" & boxA1C.Text & "|" & Result)
-        File1.WriteLine("Comment|" & boxComment.Text)
+        File1.WriteLine("Comment|" & frmLabImporter.OneLine(boxComment.Text))
         File1.Close()
 
         frmLabImporter.ckbx16.Checked = True

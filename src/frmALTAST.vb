@@ -62,7 +62,7 @@ Public Class frmALTAST
     End Sub
 
     Private Sub boxLabName_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles boxLabName.SelectedIndexChanged
-        Dim LabInfo As String() = Split(frmLabImporter.Settings(10, boxLabName.SelectedIndex), "^")
+        Dim LabInfo As String() = Split(frmLabImporter.OrderedLab(boxLabName.SelectedIndex), "^")
         boxLabCode.Text = LabInfo(0)
         Erase LabInfo
     End Sub
@@ -131,7 +131,7 @@ Public Class frmALTAST
         File1.WriteLine(boxLot.Text & "|" & boxExp.Text & "|" & boxLabCode.Text)
         File1.WriteLine("ALT|" & boxALT.Text & "|" & Result(0))
         File1.WriteLine("AST|" & boxAST.Text & "|" & Result(1))
-        File1.WriteLine("Comment|" & boxComment.Text)
+        File1.WriteLine("Comment|" & frmLabImporter.OneLine(boxComment.Text))
         File1.Close()
 
         frmLabImporter.ckbx21.Checked = True

@@ -64,7 +64,7 @@ Public Class frmBNP
     End Sub
 
     Private Sub boxLabName_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles boxLabName.SelectedIndexChanged
-        Dim LabInfo As String() = Split(frmLabImporter.Settings(10, boxLabName.SelectedIndex), "^")
+        Dim LabInfo As String() = Split(frmLabImporter.OrderedLab(boxLabName.SelectedIndex), "^")
         boxLabCode.Text = LabInfo(0)
         Erase LabInfo
     End Sub
@@ -129,7 +129,7 @@ Public Class frmBNP
         File1.WriteLine(boxLot.Text & "|" & boxExp.Text & "|" & boxLabName.Text & "|" & boxLabCode.Text)
         File1.WriteLine("Qualifier|" & cbxQualifier.Text)
         File1.WriteLine("BNP|" & boxBNP.Text & "|" & Result)
-        File1.WriteLine("Comment|" & boxComment.Text)
+        File1.WriteLine("Comment|" & frmLabImporter.OneLine(boxComment.Text))
         File1.Close()
 
         frmLabImporter.ckbx17.Checked = True

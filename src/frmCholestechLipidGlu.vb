@@ -64,7 +64,7 @@ Public Class frmCholestechLipidGlu
     End Sub
 
     Private Sub boxLabName_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles boxLabName.SelectedIndexChanged
-        Dim LabInfo As String() = Split(frmLabImporter.Settings(10, boxLabName.SelectedIndex), "^")
+        Dim LabInfo As String() = Split(frmLabImporter.OrderedLab(boxLabName.SelectedIndex), "^")
         boxLabCode.Text = LabInfo(0)
         Erase LabInfo
     End Sub
@@ -172,7 +172,7 @@ Public Class frmCholestechLipidGlu
         File1.WriteLine(lblNonHDL.Text & "|" & boxNonHDL.Text & "|" & Result(4) & "|43396-1")
         File1.WriteLine(lblRatio.Text & "|" & boxRatio.Text & "|" & Result(5) & "|9830-1")
         File1.WriteLine(lblGLU.Text & "|" & boxGLU.Text & "|" & Result(6) & "|2345-7")
-        File1.WriteLine("Comment|" & boxComment.Text)
+        File1.WriteLine("Comment|" & frmLabImporter.OneLine(boxComment.Text))
         File1.WriteLine(boxLabCode.Text & "|" & cbxPanel.Text & "|" & boxLabName.Text)
         File1.Close()
 

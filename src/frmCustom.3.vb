@@ -161,7 +161,7 @@ Partial Public Class frmCustom
     End Sub
 
     Private Sub boxLabName_SelectedIndexChanged(sender As Object, e As EventArgs) Handles boxLabName.SelectedIndexChanged
-        Dim LabInfo As String() = Split(frmLabImporter.Settings(10, boxLabName.SelectedIndex), "^")
+        Dim LabInfo As String() = Split(frmLabImporter.OrderedLab(boxLabName.SelectedIndex), "^")
         boxLabCode.Text = LabInfo(0)
         Erase LabInfo
     End Sub
@@ -310,7 +310,7 @@ Partial Public Class frmCustom
         For i As Integer = 0 To 29
             File1.WriteLine(ItemBox(i).Text & "|" & ValueBox(i).Text & "|" & UnitsBox(i).Text & "|" & RangeBox(i).Text & "|" & FlagBox(i).Text & "|" & Note(i) & "|" & LOINCBox(i).Text)
         Next
-        File1.WriteLine("Comment|" & boxComment.Text)
+        File1.WriteLine("Comment|" & frmLabImporter.OneLine(boxComment.Text))
         File1.Close()
     End Sub
 

@@ -152,7 +152,7 @@ Public Class frmDrugScreen1
     End Sub
 
     Private Sub boxLabName_SelectedIndexChanged(sender As Object, e As EventArgs) Handles boxLabName.SelectedIndexChanged
-        Dim LabInfo As String() = Split(frmLabImporter.Settings(10, boxLabName.SelectedIndex), "^")
+        Dim LabInfo As String() = Split(frmLabImporter.OrderedLab(boxLabName.SelectedIndex), "^")
         boxLabCode.Text = LabInfo(0)
         LabInfo = Nothing
     End Sub
@@ -184,7 +184,7 @@ Public Class frmDrugScreen1
         For i As Integer = 0 To 11
             File1.WriteLine(DrugName(i) & "|" & DrugBox(i).Text & "|" & DrugBox(i).SelectedIndex & "|" & DrugID(i))
         Next
-        File1.WriteLine("Comment|" & boxComment.Text)
+        File1.WriteLine("Comment|" & frmLabImporter.OneLine(boxComment.Text))
         File1.Close()
 
         ' Marks this test as recorded on the main screen.

@@ -82,7 +82,7 @@ Public Class frmDrugScreen2
     End Sub
 
     Private Sub boxLabName_SelectedIndexChanged(sender As Object, e As EventArgs) Handles boxLabName.SelectedIndexChanged
-        Dim LabInfo As String() = Split(frmLabImporter.Settings(10, boxLabName.SelectedIndex), "^")
+        Dim LabInfo As String() = Split(frmLabImporter.OrderedLab(boxLabName.SelectedIndex), "^")
         boxLabCode.Text = LabInfo(0)
         LabInfo = Nothing
     End Sub
@@ -108,7 +108,7 @@ Public Class frmDrugScreen2
         For i As Integer = 0 To 15
             File1.WriteLine(DrugText(i).Text & "|" & DrugBox(i).Text & "|" & Flag(DrugBox(i).SelectedIndex))
         Next
-        File1.WriteLine("Comment|" & boxComment.Text)
+        File1.WriteLine("Comment|" & frmLabImporter.OneLine(boxComment.Text))
         File1.Close()
 
         ' Marks this test as recorded on the main screen.

@@ -203,7 +203,7 @@ Public Class frmDrugScreen3
     End Function
 
     Private Sub boxLabName_SelectedIndexChanged(sender As Object, e As EventArgs) Handles boxLabName.SelectedIndexChanged
-        Dim LabInfo As String() = Split(frmLabImporter.Settings(10, boxLabName.SelectedIndex), "^")
+        Dim LabInfo As String() = Split(frmLabImporter.OrderedLab(boxLabName.SelectedIndex), "^")
         boxLabCode.Text = LabInfo(0)
         LabInfo = Nothing
     End Sub
@@ -238,7 +238,7 @@ Public Class frmDrugScreen3
         For i As Integer = 0 To 4
             File1.WriteLine(AName(i) & "|" & ABox(i).SelectedIndex & "|" & AID(i))
         Next
-        File1.WriteLine("Comment|" & boxComment.Text)
+        File1.WriteLine("Comment|" & frmLabImporter.OneLine(boxComment.Text))
         File1.Close()
 
         frmLabImporter.ckbx1.Checked = True

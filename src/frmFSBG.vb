@@ -62,7 +62,7 @@ Public Class frmFSBG
     End Sub
 
     Private Sub boxLabName_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles boxLabName.SelectedIndexChanged
-        Dim LabInfo As String() = Split(frmLabImporter.Settings(10, boxLabName.SelectedIndex), "^")
+        Dim LabInfo As String() = Split(frmLabImporter.OrderedLab(boxLabName.SelectedIndex), "^")
         boxLabCode.Text = LabInfo(0)
         Erase LabInfo
     End Sub
@@ -139,7 +139,7 @@ Public Class frmFSBG
         Dim File1 As New System.IO.StreamWriter("TempFiles" & frmLabImporter.Instance & "/FSBG.tmp")
         File1.WriteLine(boxLot.Text & "|" & boxExp.Text & "|" & boxLabName.Text & "|" & boxLabCode.Text)
         File1.WriteLine("Glucose|" & boxGlucose.Text & "|" & cbxFasting.SelectedIndex & "|" & lblRange.Text & "|" & Result)
-        File1.WriteLine("Comment|" & boxComment.Text)
+        File1.WriteLine("Comment|" & frmLabImporter.OneLine(boxComment.Text))
         File1.Close()
 
         frmLabImporter.ckbx7.Checked = True

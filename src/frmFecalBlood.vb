@@ -110,7 +110,7 @@ Public Class frmFecalBlood
 
     Private Sub boxLabName_SelectedIndexChanged(sender As Object, e As EventArgs) Handles boxLabName.SelectedIndexChanged
         Dim TempArray As String()
-        TempArray = Split(frmLabImporter.Settings(10, boxLabName.SelectedIndex), "^")
+        TempArray = Split(frmLabImporter.OrderedLab(boxLabName.SelectedIndex), "^")
         boxLabCode.Text = TempArray(0)
         TempArray = Nothing
     End Sub
@@ -201,7 +201,7 @@ Public Class frmFecalBlood
             eWriter.WriteLine("Card 1|" & cbx1.Text & "|" & Result(0) & "|14563-1")
             eWriter.WriteLine("Card 2|" & cbx2.Text & "|" & Result(1) & "|14564-9")
             eWriter.WriteLine("Card 3|" & cbx3.Text & "|" & Result(2) & "|14565-6")
-            eWriter.WriteLine("Comment|" & boxComment.Text)
+            eWriter.WriteLine("Comment|" & frmLabImporter.OneLine(boxComment.Text))
             eWriter.Close()
             Result = Nothing
             ' ckbx23 marks that saved results exist. Cancel sets it from whether the file is

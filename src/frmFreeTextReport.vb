@@ -68,7 +68,7 @@ Public Class frmFreeTextReport
 
     End Sub
     Private Sub boxLabName_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles boxLabName.SelectedIndexChanged
-        Dim splitter As String() = Split(frmLabImporter.Settings(10, boxLabName.SelectedIndex), "^")
+        Dim splitter As String() = Split(frmLabImporter.OrderedLab(boxLabName.SelectedIndex), "^")
         boxLabCode.Text = splitter(0)
         splitter = Nothing
     End Sub

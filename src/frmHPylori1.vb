@@ -63,7 +63,7 @@ Public Class frmHPylori1
     End Sub
 
     Private Sub boxLabName_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles boxLabName.SelectedIndexChanged
-        Dim LabInfo As String() = Split(frmLabImporter.Settings(10, boxLabName.SelectedIndex), "^")
+        Dim LabInfo As String() = Split(frmLabImporter.OrderedLab(boxLabName.SelectedIndex), "^")
         boxLabCode.Text = LabInfo(0)
         Erase LabInfo
     End Sub
@@ -121,7 +121,7 @@ Public Class frmHPylori1
         File1.WriteLine("H. pylori (DPM)|" & boxResult.Text & "|" & Result)
         File1.WriteLine("Sample (CPM)|" & boxReading1.Text & "|")
         File1.WriteLine("Background (CPM)|" & boxReading2.Text & "|")
-        File1.WriteLine("Comment|" & boxComment.Text)
+        File1.WriteLine("Comment|" & frmLabImporter.OneLine(boxComment.Text))
         File1.Close()
 
         frmLabImporter.ckbx8.Checked = True

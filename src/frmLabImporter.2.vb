@@ -8,7 +8,7 @@ Partial Public Class frmLabImporter
         Try
             If Not System.IO.File.Exists("UpdateLabImporterPro.exe") Then
                 My.Computer.Network.DownloadFile( _
-                 "http://www.updates.example/LabImporterPro/UpdateLabImporterPro.exe", _
+                 "https://www.updates.example/LabImporterPro/UpdateLabImporterPro.exe", _
                  "UpdateLabImporterPro.temp", "", "", True, 500, True)
                 If System.IO.File.Exists("UpdateLabImporterPro.exe") Then
                     My.Computer.FileSystem.DeleteFile("UpdateLabImporterPro.exe")
@@ -196,7 +196,7 @@ Partial Public Class frmLabImporter
 
         'check for program update
         Dim myDate As Date
-        myDate = Settings(8, 5)
+        myDate = Date.ParseExact(Settings(8, 5), "MM-dd-yyyy", Globalization.CultureInfo.InvariantCulture)
 
         If DateDiff(DateInterval.Day, myDate, Now()) >= 30 Then
 
@@ -336,9 +336,7 @@ Partial Public Class frmLabImporter
                     strDOB(1) = stritms(7).Substring(4, 2)
                     strDOB(2) = stritms(7).Substring(6, 2)
 
-                    boxDOB.Text = strDOB(1) _
-                        & "/" & strDOB(2) _
-                        & "/" & strDOB(0)
+                    boxDOB.Value = New Date(strDOB(0), strDOB(1), strDOB(2))
                     boxGender.Text = stritms(8)
 
                     'read ORC line for physician info in format: XX^last^first^^Title^^Suffix^Namespace^^UDN where XX is UPIN or NP (NPI) followed by number.
@@ -407,17 +405,15 @@ Partial Public Class frmLabImporter
 
     Public Sub DownloadProgramVersion()
         Try
-            If Not System.IO.File.Exists("Program.version") Then
-                My.Computer.Network.DownloadFile( _
-                 "http://www.updates.example/LabImporterPro/Program.version", _
-                 "Program.version.temp", "", "", True, 500, True)
+            My.Computer.Network.DownloadFile( _
+             "https://www.updates.example/LabImporterPro/Program.version", _
+             "Program.version.temp", "", "", True, 500, True)
 
-                If System.IO.File.Exists("Program.version") Then
-                    My.Computer.FileSystem.DeleteFile("Program.version")
-                End If
-
-                My.Computer.FileSystem.RenameFile(("Program.version.temp"), "Program.version")
+            If System.IO.File.Exists("Program.version") Then
+                My.Computer.FileSystem.DeleteFile("Program.version")
             End If
+
+            My.Computer.FileSystem.RenameFile(("Program.version.temp"), "Program.version")
 
         Catch ex As Exception
             My.Computer.FileSystem.WriteAllText(("Program.version"), VersionDate, False)
@@ -454,6 +450,25 @@ Partial Public Class frmLabImporter
 
     End Sub
 
+    ''' <summary>
+    ''' The ordered lab ("code^name") at a position of a result screen's lab name list, which leaves
+    ''' out the empty Settings(10, i) slots; "" for the blank item at its end or no selection.
+    ''' </summary>
+    Public Shared Function OrderedLab(ByVal ListIndex As Integer) As String
+        For i As Integer = 0 To 30
+            If Settings(10, i) <> "" Then
+                If ListIndex = 0 Then Return Settings(10, i)
+                ListIndex = ListIndex - 1
+            End If
+        Next
+        Return ""
+    End Function
+
+    ''' <summary>A comment or note as the one row of a tmp file it is saved in: each line break becomes a space.</summary>
+    Public Shared Function OneLine(ByVal Text As String) As String
+        Return Replace(Replace(Text, vbCr, ""), vbLf, " ")
+    End Function
+
     Private Sub UpdateLabCodesFromPreviousResultToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpdateLabCodesFromPreviousResultToolStripMenuItem.Click
         frmUpdateCodes.Show()
     End Sub
@@ -468,7 +483,7 @@ Partial Public Class frmLabImporter
     Private Sub CheckForUpdateToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckForUpdateToolStripMenuItem.Click
         Try
             My.Computer.Network.DownloadFile( _
-         "http://www.updates.example/LabImporterPro/Program.version", _
+         "https://www.updates.example/LabImporterPro/Program.version", _
          "Program.version.temp", "", "", True, 500, True)
 
             If System.IO.File.Exists("Program.version") Then
@@ -659,7 +674,7 @@ Partial Public Class frmLabImporter
             Validation(2) = False
         Else
             boxProviderLast.BackColor = Color.White
-            Validation(2) = True
+            Validation(2) = Not (boxProviderFirst.Text = "" Or boxProviderFirst.Text = "PROV. FIRST NAME")
         End If
 
     End Sub
@@ -688,7 +703,7 @@ Partial Public Class frmLabImporter
             Validation(2) = False
         Else
             boxProviderFirst.BackColor = Color.White
-            Validation(2) = True
+            Validation(2) = Not (boxProviderLast.Text = "" Or boxProviderLast.Text = "PROV. LAST NAME")
         End If
 
     End Sub

@@ -265,10 +265,10 @@ Partial Public Class frmLabImporter
 
                     boxFName.Text = currentRow(1)
                     boxLName.Text = currentRow(2)
-                    ' CDate parses the file's date with the current culture. The result is then
-                    ' written back in MM/dd/yyyy form.
+                    ' CDate parses the file's date with the current culture, the one the program
+                    ' writes it in.
                     Dim dob As Date = CDate(currentRow(4))
-                    boxDOB.Text = dob.ToString("MM/dd/yyyy")
+                    boxDOB.Value = dob
                     boxGender.Text = currentRow(3)
                     boxProviderLast.Text = currentRow(6)
                     boxProviderFirst.Text = currentRow(7)

@@ -56,22 +56,22 @@ Partial Public Class frmLabImporter
             MsgBox("Please select at least 1 lab to export", MsgBoxStyle.OkOnly, "No Labs Checked")
         Else
             'These declarations are next here due to possible time changes
-            ConvertedDate = CDate(dtpRequested.Text)
+            ConvertedDate = dtpRequested.Value
             ' 14-digit HL7 timestamp in 24-hour time, so 2:05:09 PM ends in 140509.
             Requested = ConvertedDate.ToString("yyyyMMddHHmmss")
-            ConvertedDate = CDate(dtpReceived.Text)
+            ConvertedDate = dtpReceived.Value
             Received = ConvertedDate.ToString("yyyyMMddHHmmss")
-            ConvertedDate = CDate(dtpResulted.Text)
+            ConvertedDate = dtpResulted.Value
             Resulted = ConvertedDate.ToString("yyyyMMddHHmmss")
             ' When Settings(8, 2) is zero, the two observation pickers are used. Any other value
             ' collapses the observation window to the requested time, with start and end equal.
             If Settings(8, 2) = 0 Then
-                ConvertedDate = CDate(dtpObservationStart.Text)
+                ConvertedDate = dtpObservationStart.Value
                 ObservationStart = ConvertedDate.ToString("yyyyMMddHHmmss")
-                ConvertedDate = CDate(dtpObservationEnd.Text)
+                ConvertedDate = dtpObservationEnd.Value
                 ObservationEnd = ConvertedDate.ToString("yyyyMMddHHmmss")
             Else
-                ConvertedDate = CDate(dtpRequested.Text)
+                ConvertedDate = dtpRequested.Value
                 ObservationStart = ConvertedDate.ToString("yyyyMMddHHmmss")
                 ObservationEnd = ConvertedDate.ToString("yyyyMMddHHmmss")
             End If
@@ -642,11 +642,11 @@ Partial Public Class frmLabImporter
                 ' Compared as a number: 0 writes Yes and any other number No. Empty or non-numeric
                 ' text raises InvalidCastException.
                 If EXPResults(0, 2) = 0 Then
-                    sw.WriteLine("OBX|1|ST|0701^Fasting||Yes||||||F|||" & ObservationStart)
+                    sw.WriteLine("OBX|2|ST|0701^Fasting||Yes||||||F|||" & ObservationStart)
                 Else
-                    sw.WriteLine("OBX|1|ST|0701^Fasting||No||||||F|||" & ObservationStart)
+                    sw.WriteLine("OBX|2|ST|0701^Fasting||No||||||F|||" & ObservationStart)
                 End If
-                Count = 2
+                Count = 3
                 If EXPResults(1, 1) <> "" Then
                     sw.WriteLine("OBX|" & Count & "|TX|0702^" & EXPResults(1, 0) & "||" & EXPResults(1, 1) & "||||||F|||" & ObservationStart)
                     Count = Count + 1
@@ -855,10 +855,10 @@ Partial Public Class frmLabImporter
                 End Using
                 ' OBR-4 and OBR-15 come from the file's last row instead of fixed text.
                 sw.WriteLine("OBR|" & LabNumber & "|" & ORCID & "|" & ORCID & "|" & EXPResults(3, 0) & "^" & EXPResults(3, 1) & "||" & Requested & "|" & ObservationStart & "|" & ObservationEnd & "||||||" & Received & "|" & EXPResults(3, 3) & "|" & Provider & "^^^^^^^" & Settings(7, 0) & "|" & Settings(3, 0) & "|||" & Settings(1, 0) & "|" & Settings(2, 0) & "|" & Resulted & "|||F|||||||||" & cbxTechnician.Text & "||" & Requested)
-                sw.WriteLine("OBX|1|ST|1201^" & EXPResults(0, 0) & "||" & EXPResults(0, 1) & "|||" & EXPResults(0, 2) & "|||F|||" & ObservationStart)
+                sw.WriteLine("OBX|1|ST|5876-8^" & EXPResults(0, 0) & "||" & EXPResults(0, 1) & "|||" & EXPResults(0, 2) & "|||F|||" & ObservationStart)
                 Count = 2
                 If EXPResults(1, 1) <> "" Then
-                    sw.WriteLine("OBX|" & Count & "|TX|5876-8^" & EXPResults(1, 0) & "||" & EXPResults(1, 1) & "||||||F|||" & ObservationStart)
+                    sw.WriteLine("OBX|" & Count & "|TX|1202^" & EXPResults(1, 0) & "||" & EXPResults(1, 1) & "||||||F|||" & ObservationStart)
                     Count = Count + 1
                 End If
                 If EXPResults(2, 0) <> "" And EXPResults(2, 1) <> "" Then
@@ -1211,9 +1211,9 @@ Partial Public Class frmLabImporter
                 While Count < 3
                     If EXPResults(Count, 2) <> "U" Then
                         sw.WriteLine("OBX|" & MiniCount & "|ST|" & EXPResults(Count, 3) & "^" & EXPResults(Count, 0) & "||" & EXPResults(Count, 1) & "|||" & EXPResults(Count, 2) & "|||F|||" & ObservationStart)
+                        MiniCount = MiniCount + 1
                     End If
                     Count = Count + 1
-                    MiniCount = MiniCount + 1
                 End While
                 If EXPResults(3, 1) <> "" Then
                     ' Generated ID is 23 plus the two-digit set ID.
@@ -1432,7 +1432,7 @@ Partial Public Class frmLabImporter
                 While Settings(6, 0) >= I
 
                     ' HasResults is reset per lab. A lab with no value in any result row writes no
-                    ' OBR or OBX.
+                    ' OBR or OBX and gives its OBR number back.
                     HasResults = False
                     LabNumber = LabNumber + 1
                     Count = 1
@@ -1545,6 +1545,8 @@ Partial Public Class frmLabImporter
                             sw.WriteLine("OBX|" & SecondaryCount & "|TX|" & 3000 + LabNumber & I & SecondaryCount.ToString("D2") & "^Lot/Exp. Date||Lot: " & EXPResults(0, 2) & " - Exp. Date: " & EXPResults(0, 3) & "||||||F|||" & ObservationStart)
                         End If
                         EXPResults = Nothing
+                    Else
+                        LabNumber = LabNumber - 1
                     End If
                     I = I + 1
                 End While

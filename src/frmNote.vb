@@ -12,7 +12,7 @@ Public Class frmNote
     End Sub
 
     Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
-        frmCustom.Note(frmCustom.NoteNumber) = Replace(Replace(boxNote.Text, vbCr, ""), vbLf, " ")
+        frmCustom.Note(frmCustom.NoteNumber) = frmLabImporter.OneLine(boxNote.Text)
         ' The row's note box shows whether it has a note.
         frmCustom.NoteBox(frmCustom.NoteNumber).Checked = frmCustom.Note(frmCustom.NoteNumber) <> ""
         frmCustom.Enabled = True

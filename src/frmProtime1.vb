@@ -66,8 +66,8 @@ Public Class frmProtime1
         'Fill Lab Name dropdown list with values in Settings file
         Dim fieldsLN() As String
         For i As Integer = 0 To 31 - 1
-            ' Each entry is "code^name". The SelectedIndexChanged lookup uses the list position as
-            ' the Settings index, so filled entries must stay contiguous from 0.
+            ' Each entry is "code^name"; empty entries are left out of the list, and
+            ' SelectedIndexChanged finds the entry of a list position with OrderedLab.
             If frmLabImporter.Settings(10, i) <> "" Then
                 fieldsLN = Split(frmLabImporter.Settings(10, i), "^")
                 boxLabName.Items.Add(fieldsLN(1))
@@ -98,7 +98,7 @@ Public Class frmProtime1
     Private Sub boxLabName_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles boxLabName.SelectedIndexChanged
         'This chunk of code is so selecting the lablab_name value will automatically display that lablab's lab code from the Settings file
         Dim fields() As String
-        fields = Split(frmLabImporter.Settings(10, boxLabName.SelectedIndex), "^")
+        fields = Split(frmLabImporter.OrderedLab(boxLabName.SelectedIndex), "^")
         ' Field 0 is the lab code. Choosing a lab replaces any code already typed.
         boxLabCode.Text = fields(0)
         fields = Nothing
@@ -195,7 +195,7 @@ Public Class frmProtime1
         If System.IO.File.Exists("TempFiles" & frmLabImporter.Instance & "/Protime1.tmp") Then System.IO.File.Delete("TempFiles" & frmLabImporter.Instance & "/Protime1.tmp")
         'This saves the values into a new asc file
         'But if PT and INR are left blank, then no asc file is created, and therefore a checkmark cannot be made
-        If boxPT.Text = "" Or boxINR.Text = "" Then
+        If boxPT.Text = "" Or boxINR.Text = "" Or boxPT.Text.Split(".").Length - 1 > 1 Or boxINR.Text.Split(".").Length - 1 > 1 Then
             ' The file was already deleted above, so a Cancel after this message unchecks ckbx6.
             MsgBox("Please enter all values.")
         Else
@@ -208,7 +208,7 @@ Public Class frmProtime1
             objWriter.WriteLine("PT (seconds)|" & boxPT.Text & "|" & Result(0))
             objWriter.WriteLine("INR|" & boxINR.Text & "|" & Result(1))
             objWriter.WriteLine("% Q|" & boxQ.Text & "|")
-            objWriter.WriteLine("Comment|" & boxComment.Text)
+            objWriter.WriteLine("Comment|" & frmLabImporter.OneLine(boxComment.Text))
             objWriter.Close()
             Result = Nothing
             ' Re-enables the main form that Load disabled.

@@ -2,7 +2,11 @@ Imports System.Drawing.Printing
 
 Public Class frmSettings
 
+    ''' <summary>Settings(7, 0), (8, 2) and (8, 7) as Load found them, which Cancel puts back.</summary>
+    Dim Loaded(2) As String
+
     Private Sub frmSettings_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Loaded = {frmLabImporter.Settings(7, 0), frmLabImporter.Settings(8, 2), frmLabImporter.Settings(8, 7)}
 
         'Set up all boxes
         Dim TechBoxArray As TextBox() = {boxTech1, boxTech2, boxTech3, boxTech4, boxTech5, boxTech6}
@@ -59,8 +63,7 @@ Public Class frmSettings
     End Sub
 
     ''' <summary>
-    ''' This writes to the shared Settings at once, so the change stays in memory even after Cancel.
-    ''' It only reaches the file if a later save runs.
+    ''' This writes to the shared Settings at once; Cancel puts back the value Load found.
     ''' </summary>
     Private Sub cbxProviderIDType_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbxProviderIDType.SelectedIndexChanged
         If cbxProviderIDType.SelectedIndex = 0 Then
@@ -155,6 +158,9 @@ Public Class frmSettings
 
     'Hides screen on button press
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
+        frmLabImporter.Settings(7, 0) = Loaded(0)
+        frmLabImporter.Settings(8, 2) = Loaded(1)
+        frmLabImporter.Settings(8, 7) = Loaded(2)
         frmLabImporter.Show()
         Close()
     End Sub

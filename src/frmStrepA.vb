@@ -66,7 +66,7 @@ Public Class frmStrepA
     End Sub
 
     Private Sub boxLabName_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles boxLabName.SelectedIndexChanged
-        Dim LabInfo As String() = Split(frmLabImporter.Settings(10, boxLabName.SelectedIndex), "^")
+        Dim LabInfo As String() = Split(frmLabImporter.OrderedLab(boxLabName.SelectedIndex), "^")
         boxLabCode.Text = LabInfo(0)
         Erase LabInfo
     End Sub
@@ -102,7 +102,7 @@ Public Class frmStrepA
         Dim File1 As New System.IO.StreamWriter("TempFiles" & frmLabImporter.Instance & "/StrepA.tmp")
         File1.WriteLine(boxLot.Text & "|" & boxExp.Text & "|" & boxLabCode.Text)
         File1.WriteLine("Strep A|" & cbxResult.Text & "|" & Result)
-        File1.WriteLine("Comment|" & boxComment.Text)
+        File1.WriteLine("Comment|" & frmLabImporter.OneLine(boxComment.Text))
         File1.Close()
 
         frmLabImporter.ckbx10.Checked = True

@@ -191,7 +191,7 @@ Public Class frmUrinalysis1
     Private Sub boxLabName_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles boxLabName.SelectedIndexChanged
         ' Index -1 occurs when the list is cleared on load. There is no setting to read then.
         If boxLabName.SelectedIndex < 0 Then Exit Sub
-        Dim tmp1() As String = Split(frmLabImporter.Settings(10, boxLabName.SelectedIndex), "^")
+        Dim tmp1() As String = Split(frmLabImporter.OrderedLab(boxLabName.SelectedIndex), "^")
         boxLabCode.Text = tmp1(0)
         tmp1 = Nothing
     End Sub
@@ -287,7 +287,9 @@ Public Class frmUrinalysis1
 
     '***SG unit selector***
     Private Sub cbxSG_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbxSG.SelectedIndexChanged
-        ' This only recolours the label. Result(5) is recomputed only when boxSG text changes.
+        ' The SG flag depends on the unit too, so it is worked out again before the label is
+        ' recoloured.
+        boxSG_TextChanged(boxSG, e)
         If cbxSG.Text = "" Then
             lblSG.ForeColor = Color.Black
         Else
@@ -472,8 +474,8 @@ Public Class frmUrinalysis1
     End Sub
 
     ''' <summary>
-    ''' Saving requires every test box to be non-empty. Color and clarity come from drop-down lists
-    ''' that always hold a selection. Nothing else is validated here.
+    ''' Saving requires every test box to be non-empty, and SG, pH and URO to have no more than one
+    ''' ".". Color and clarity come from drop-down lists that always hold a selection.
     ''' </summary>
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
 
@@ -483,7 +485,8 @@ Public Class frmUrinalysis1
         Act1 = Nothing
 
         'if all values are not null, save. If not, provide error message.
-        If boxGLU.Text = "" Or boxBIL.Text = "" Or boxKET.Text = "" Or boxSG.Text = "" Or boxBLO.Text = "" Or boxpH.Text = "" Or boxPRO.Text = "" Or boxURO.Text = "" Or boxNIT.Text = "" Or boxLEU.Text = "" Then
+        If boxGLU.Text = "" Or boxBIL.Text = "" Or boxKET.Text = "" Or boxSG.Text = "" Or boxBLO.Text = "" Or boxpH.Text = "" Or boxPRO.Text = "" Or boxURO.Text = "" Or boxNIT.Text = "" Or boxLEU.Text = "" _
+            Or boxSG.Text.Split("."c).Length - 1 > 1 Or boxpH.Text.Split("."c).Length - 1 > 1 Or boxURO.Text.Split("."c).Length - 1 > 1 Then
             MsgBox("Please enter all values.")
             Act1 = False
         Else
@@ -518,7 +521,7 @@ Public Class frmUrinalysis1
             currentRow.WriteLine("UROBILINOGEN" & "|" & boxURO.Text & "|" & Result(9))
             currentRow.WriteLine("NITRITE" & "|" & boxNIT.Text & "|" & Result(10))
             currentRow.WriteLine("LEUKOCYTES" & "|" & boxLEU.Text & "|" & Result(11))
-            currentRow.WriteLine("Comment" & "|" & boxComment.Text)
+            currentRow.WriteLine("Comment" & "|" & frmLabImporter.OneLine(boxComment.Text))
             currentRow.Close()
 
             Result = Nothing

@@ -87,9 +87,9 @@ Public Class CustomLabTests
                    Assert.Equal("NTE|1||fasting", hl7(3))
                    Assert.StartsWith("OBX|3|TX|3001103^Comment||seen|", hl7(4))
                    Assert.StartsWith("OBX|4|TX|3001104^Lot/Exp. Date||Lot: L7 - Exp. Date: 12/2027|", hl7(5))
-                   Assert.StartsWith("OBR|3|", hl7(6))
-                   Assert.Contains("|99903^Hgb|", hl7(6))
-                   Assert.StartsWith("OBX|1|ST|3003301^Hemoglobin||13.5||||||F|||", hl7(7))
+                   Assert.StartsWith("OBR|2|", hl7(6))
+                   Assert.Contains("|99902^Hgb|", hl7(6))
+                   Assert.StartsWith("OBX|1|ST|3002301^Hemoglobin||13.5||||||F|||", hl7(7))
                End Sub)
     End Sub
 

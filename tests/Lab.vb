@@ -62,6 +62,17 @@ Module Lab
         Return Ui.Forms.frmLabImporter
     End Function
 
+    ''' <summary>Runs the action on a machine whose culture writes the day before the month (en-GB).</summary>
+    Public Sub DayFirst(ByVal action As Action)
+        Dim was = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+        Try
+            action()
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = was
+        End Try
+    End Sub
+
     ''' <summary>Looks up a patient of Patients.txt by ID on the main window.</summary>
     Public Sub Patient(ByVal id As String)
         Ui.Forms.frmLabImporter.boxPatientID.Text = id

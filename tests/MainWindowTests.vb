@@ -31,6 +31,10 @@ Public Class MainWindowTests
                    Lab.Patient("")
                    Assert.Equal({"Patient Not Found", "No ID Selected"}, Ui.Seen.Select(Function(s) s.Split("|"c)(0)).ToArray())
                    Assert.Equal("FIRST NAME", main.boxFName.Text)
+                   ' A row as manual entry writes it on a machine that puts the day first.
+                   File.AppendAllText("Patients.txt", "0004|EVE|DAY|FEMALE|31/10/1975|U1|DOE|JO|" & vbCrLf)
+                   Lab.DayFirst(Sub() Lab.Patient("0004"))
+                   Assert.Equal(#10/31/1975#, main.boxDOB.Value)
                End Sub)
     End Sub
 
@@ -130,8 +134,11 @@ Public Class MainWindowTests
                    Ui.Forms.frmProtime1.boxPT.Text = "12.5"
                    Ui.Forms.frmProtime1.boxINR.Text = "1.1"
                    Ui.Forms.frmProtime1.btnSave.PerformClick()
-                   Dim hl7 = Lab.Export()
+                   main.dtpResulted.Value = #3/14/2024 10:20:30 AM#
+                   Dim hl7 As String() = Nothing
+                   Lab.DayFirst(Sub() hl7 = Lab.Export())
                    Assert.Equal("MSH|PID|ORC|OBR|OBX|OBX|OBR", String.Join("|", hl7.Select(Function(l) l.Substring(0, 3)).Take(7)))
+                   Assert.StartsWith("MSH|^~\&|LabImporterPro||EMR||20240314102030||ORU|", hl7(0))
                    Assert.StartsWith("PID|1|0001|0001||IMAGINARY^JOHN||19350101|M", hl7(1))
                    Assert.Contains("|POSITIVE|", hl7(4))
                    Assert.StartsWith("OBR|2|", hl7.First(Function(l) l.Contains("Prothrombin") AndAlso l.StartsWith("OBR")))
@@ -193,6 +200,10 @@ Public Class MainWindowTests
                                  "Ordered Labs|The following labs have been ordered for JANE SMITH:" & vbCrLf & vbCrLf & "Influenza, Protime."},
                                 Ui.Seen.Take(2).ToArray())
                    Assert.StartsWith("Invalid File|", Ui.Seen(2))
+                   main.boxDOB.Value = #1/1/1950#
+                   Ui.OnModal = Ui.ChooseFile(main.OpenFileDialog1, Path.GetFullPath("order.hl7"))
+                   Lab.DayFirst(Sub() main.LoadLabCodesFromFileToolStripMenuItem.PerformClick())
+                   Assert.Equal(#1/15/1980#, main.boxDOB.Value)
                End Sub)
     End Sub
 
@@ -220,6 +231,13 @@ Public Class MainWindowTests
                        Assert.Equal("You have the most recent version.", Ui.Forms.frmUpdate.lblText.Text)
                        main.AboutToolStripMenuItem.PerformClick()
                        Assert.StartsWith("About Lab Importer Pro|Lab Importer Pro - Build: 05-06-2016", Ui.Seen.Last())
+                       ' A start 30 days after the last check asks the server again, on a day-first machine too.
+                       File.WriteAllText(served, newer)
+                       Dim lines = File.ReadAllLines("SettingsPro.sli")
+                       lines(8) = "8|0|0|0||01-13-2016||True|1|"
+                       File.WriteAllLines("SettingsPro.sli", lines)
+                       Lab.DayFirst(Sub() Lab.Restart())
+                       Assert.Equal("There is a new version available.", Ui.Forms.frmUpdate.lblText.Text)
                    End Sub)
         Finally
             File.WriteAllText(served, newer)
@@ -236,6 +254,12 @@ Public Class MainWindowTests
                    Ui.Forms.frmLotExp.boxExp5.Text = "12/2027"
                    Ui.Forms.frmLotExp.btnSave.PerformClick()
                    Assert.StartsWith("FLU42|12/2027|", File.ReadAllLines("LotExpPro.sli")(5))
+                   main.SettingsToolStripMenuItem.PerformClick()
+                   Ui.Forms.frmSettings.cbxProviderIDType.SelectedIndex = 1
+                   Ui.Forms.frmSettings.cbxObservation.SelectedIndex = 1
+                   Ui.Forms.frmSettings.cbxPrintLabels.Checked = False
+                   Ui.Forms.frmSettings.btnCancel.PerformClick()
+                   Assert.Equal({"U", "0", "True"}, {frmLabImporter.Settings(7, 0), frmLabImporter.Settings(8, 2), frmLabImporter.Settings(8, 7)})
                    main.SettingsToolStripMenuItem.PerformClick()
                    Dim settings = Ui.Forms.frmSettings
                    Assert.Equal("TECH B", settings.boxTech2.Text)

@@ -48,7 +48,7 @@ Public Class ResultScreens2Tests
                    Dim obr = Lab.Group("RSV")
                    Assert.Contains("|RSV77^RSV|", obr(0))
                    Assert.Contains("|Nasal Wash|", obr(0))
-                   Assert.StartsWith("OBX|1|ST|1201^RSV||POSITIVE|||A|", obr(1))
+                   Assert.StartsWith("OBX|1|ST|5876-8^RSV||POSITIVE|||A|", obr(1))
                    Assert.Equal(2, obr.Length)
                End Sub)
     End Sub
