@@ -337,7 +337,7 @@ Partial Public Class frmLabImporter
                     strDOB(2) = stritms(7).Substring(6, 2)
 
                     boxDOB.Value = New Date(strDOB(0), strDOB(1), strDOB(2))
-                    boxGender.Text = stritms(8)
+                    boxGender.SelectedIndex = boxGender.FindString(stritms(8))
 
                     'read ORC line for physician info in format: XX^last^first^^Title^^Suffix^Namespace^^UDN where XX is UPIN or NP (NPI) followed by number.
                     stritms = tfp.ReadFields()
@@ -436,7 +436,7 @@ Partial Public Class frmLabImporter
         OrderArray = Nothing
 
         'display ordered labs
-        If Settings(10, 0) <> "" Then
+        If OrderString <> "" Then
 
             'trim extra comma and space 
             OrderString = OrderString.Substring(0, Len(OrderString) - 2) & "."

@@ -25,8 +25,7 @@ Partial Public Class frmLabImporter
             End If
         End If
         ' These conversions run before any of the messages below. A DOB that CDate cannot parse
-        ' raises InvalidCastException, and an empty gender box makes Substring throw, before the
-        ' user sees a validation message.
+        ' raises InvalidCastException before the user sees a validation message.
         PID = boxPatientID.Text
         ' HL7 person name as family^given, for example SMITH and JOHN give SMITH^JOHN. A ^ or |
         ' typed into either box is written as-is and shifts the components or fields that follow.
@@ -36,8 +35,9 @@ Partial Public Class frmLabImporter
         Dim ConvertedDate As Date = CDate(boxDOB.Text)
         ' HL7 date without time: eight digits, year first.
         PDOB = ConvertedDate.ToString("yyyyMMdd")
-        ' Only the first character is sent, so Male becomes M and Female becomes F.
-        PGender = boxGender.Text.Substring(0, 1)
+        ' Only the first character is sent, so Male becomes M, Female F and an unknown (empty) gender
+        ' nothing.
+        PGender = Strings.Left(boxGender.Text, 1)
         ' UPIN^LastName. It is reused in ORC-12 and in every OBR-16.
         Provider = boxUPIN.Text & "^" & boxProviderLast.Text
         ' Only the first failing check in this chain is reported. The folder text is joined

@@ -67,6 +67,8 @@ Public Class ExistingScreensTests
         Ui.Run(Sub()
                    Dim main = Lab.MainWindow()
                    frmLabImporter.Settings(10, 1) = "LAB2^Second Lab"
+                   main.ListOrderedLabsToolStripMenuItem.PerformClick()
+                   Assert.EndsWith(vbCrLf & vbCrLf & "Second Lab.", Ui.Seen.Single())
                    Ui.Fire(main.ckbx3, "Click")
                    Ui.Forms.frmUrinalysis1.boxLabName.SelectedIndex = 0
                    Assert.Equal("LAB2", Ui.Forms.frmUrinalysis1.boxLabCode.Text)

@@ -193,17 +193,22 @@ Public Class MainWindowTests
                        Ui.OnModal = Ui.ChooseFile(main.OpenFileDialog1, Path.GetFullPath(name))
                        main.LoadLabCodesFromFileToolStripMenuItem.PerformClick()
                    Next
-                   Assert.Equal({"0042", "JANE", "SMITH", "HOUSE", "NP1234567890", "20240304-0042"},
-                                {main.boxPatientID.Text, main.boxFName.Text, main.boxLName.Text, main.boxProviderLast.Text, main.boxUPIN.Text, main.boxOrderID.Text})
+                   Assert.Equal({"0042", "JANE", "SMITH", "FEMALE", "HOUSE", "NP1234567890", "20240304-0042"},
+                                {main.boxPatientID.Text, main.boxFName.Text, main.boxLName.Text, main.boxGender.Text, main.boxProviderLast.Text, main.boxUPIN.Text, main.boxOrderID.Text})
                    Assert.Equal("85610^Protime", frmLabImporter.Settings(10, 1))
                    Assert.Equal({"Ordered Labs|There are not any labs ordered for FIRST NAME LAST NAME.",
                                  "Ordered Labs|The following labs have been ordered for JANE SMITH:" & vbCrLf & vbCrLf & "Influenza, Protime."},
                                 Ui.Seen.Take(2).ToArray())
                    Assert.StartsWith("Invalid File|", Ui.Seen(2))
+                   ' Again on a day-first machine, for a patient of unknown sex, then exported.
                    main.boxDOB.Value = #1/1/1950#
+                   File.WriteAllText("order.hl7", File.ReadAllText("order.hl7").Replace("|19800115|F", "|19800115|U"))
                    Ui.OnModal = Ui.ChooseFile(main.OpenFileDialog1, Path.GetFullPath("order.hl7"))
                    Lab.DayFirst(Sub() main.LoadLabCodesFromFileToolStripMenuItem.PerformClick())
                    Assert.Equal(#1/15/1980#, main.boxDOB.Value)
+                   File.WriteAllText("TempFiles0/Influenza.tmp", "|||87804" & vbLf & "INFLUENZA A|POSITIVE|A" & vbLf & "INFLUENZA B|NEGATIVE|N" & vbLf & "Comment|")
+                   main.ckbx5.Checked = True
+                   Assert.StartsWith("PID|1|0042|0042||SMITH^JANE||19800115||", Lab.Export()(1))
                End Sub)
     End Sub
 
