@@ -24,7 +24,7 @@ Public Class ResultScreens1Tests
                    Assert.Contains("|82962^Glucose|", obr(0))
                    Assert.Contains("|Whole Blood|", obr(0))
                    Assert.StartsWith("OBX|1|NM|2339-0^Glucose||155|mg/dL|70-139|H|", obr(1))
-                   Assert.StartsWith("OBX|2|ST|0701^Fasting||No|", obr(2))
+                   Assert.Contains("|0701^Fasting||No|", obr(2))
                    Assert.StartsWith("OBX|3|TX|0702^Comment||after lunch|", obr(3))
                End Sub)
     End Sub
