@@ -29,20 +29,20 @@ Partial Class frmLabImporter
         Me.LotAndExpDateToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SettingsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.CleanUpToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ManagePatientstxtToolStripMenuItem = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator()
         Me.UpdatePatientstxtFromPraxisToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ManagePatientstxtToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ManagePatientstxtToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.LoadLabCodesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.LoadLabCodesFromFileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ListOrderedLabsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
         Me.UpdateLabCodesFromPreviousResultToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.StartOverToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.CheckForUpdateToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.AboutToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ExitToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ckbx28 = New System.Windows.Forms.CheckBox()
-        Me.btxExport = New System.Windows.Forms.Button()
+        Me.btnExport = New System.Windows.Forms.Button()
         Me.ckbx0 = New System.Windows.Forms.CheckBox()
         Me.ckbx2 = New System.Windows.Forms.CheckBox()
         Me.gbxTests = New System.Windows.Forms.GroupBox()
@@ -261,7 +261,7 @@ Partial Class frmLabImporter
         '
         'SetupToolStripMenuItem
         '
-        Me.SetupToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.LotAndExpDateToolStripMenuItem, Me.SettingsToolStripMenuItem, Me.CleanUpToolStripMenuItem, Me.ManagePatientstxtToolStripMenuItem, Me.UpdatePatientstxtFromPraxisToolStripMenuItem, Me.ManagePatientstxtToolStripMenuItem1})
+        Me.SetupToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.LotAndExpDateToolStripMenuItem, Me.SettingsToolStripMenuItem, Me.CleanUpToolStripMenuItem, Me.ToolStripSeparator2, Me.UpdatePatientstxtFromPraxisToolStripMenuItem, Me.ManagePatientstxtToolStripMenuItem})
         Me.SetupToolStripMenuItem.Name = "SetupToolStripMenuItem"
         Me.SetupToolStripMenuItem.Size = New System.Drawing.Size(49, 20)
         Me.SetupToolStripMenuItem.Text = "Setup"
@@ -284,10 +284,10 @@ Partial Class frmLabImporter
         Me.CleanUpToolStripMenuItem.Size = New System.Drawing.Size(237, 22)
         Me.CleanUpToolStripMenuItem.Text = "Clean Up"
         '
-        'ManagePatientstxtToolStripMenuItem
+        'ToolStripSeparator2
         '
-        Me.ManagePatientstxtToolStripMenuItem.Name = "ManagePatientstxtToolStripMenuItem"
-        Me.ManagePatientstxtToolStripMenuItem.Size = New System.Drawing.Size(234, 6)
+        Me.ToolStripSeparator2.Name = "ToolStripSeparator2"
+        Me.ToolStripSeparator2.Size = New System.Drawing.Size(234, 6)
         '
         'UpdatePatientstxtFromPraxisToolStripMenuItem
         '
@@ -295,15 +295,15 @@ Partial Class frmLabImporter
         Me.UpdatePatientstxtFromPraxisToolStripMenuItem.Size = New System.Drawing.Size(237, 22)
         Me.UpdatePatientstxtFromPraxisToolStripMenuItem.Text = "Update Patients.txt From Praxis"
         '
-        'ManagePatientstxtToolStripMenuItem1
+        'ManagePatientstxtToolStripMenuItem
         '
-        Me.ManagePatientstxtToolStripMenuItem1.Name = "ManagePatientstxtToolStripMenuItem1"
-        Me.ManagePatientstxtToolStripMenuItem1.Size = New System.Drawing.Size(237, 22)
-        Me.ManagePatientstxtToolStripMenuItem1.Text = "Manage Patients.txt"
+        Me.ManagePatientstxtToolStripMenuItem.Name = "ManagePatientstxtToolStripMenuItem"
+        Me.ManagePatientstxtToolStripMenuItem.Size = New System.Drawing.Size(237, 22)
+        Me.ManagePatientstxtToolStripMenuItem.Text = "Manage Patients.txt"
         '
         'LoadLabCodesToolStripMenuItem
         '
-        Me.LoadLabCodesToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.LoadLabCodesFromFileToolStripMenuItem, Me.ListOrderedLabsToolStripMenuItem, Me.ToolStripMenuItem1, Me.UpdateLabCodesFromPreviousResultToolStripMenuItem})
+        Me.LoadLabCodesToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.LoadLabCodesFromFileToolStripMenuItem, Me.ListOrderedLabsToolStripMenuItem, Me.ToolStripSeparator1, Me.UpdateLabCodesFromPreviousResultToolStripMenuItem})
         Me.LoadLabCodesToolStripMenuItem.Name = "LoadLabCodesToolStripMenuItem"
         Me.LoadLabCodesToolStripMenuItem.Size = New System.Drawing.Size(74, 20)
         Me.LoadLabCodesToolStripMenuItem.Text = "Lab Codes"
@@ -320,10 +320,10 @@ Partial Class frmLabImporter
         Me.ListOrderedLabsToolStripMenuItem.Size = New System.Drawing.Size(266, 22)
         Me.ListOrderedLabsToolStripMenuItem.Text = "List Ordered Labs"
         '
-        'ToolStripMenuItem1
+        'ToolStripSeparator1
         '
-        Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
-        Me.ToolStripMenuItem1.Size = New System.Drawing.Size(263, 6)
+        Me.ToolStripSeparator1.Name = "ToolStripSeparator1"
+        Me.ToolStripSeparator1.Size = New System.Drawing.Size(263, 6)
         '
         'UpdateLabCodesFromPreviousResultToolStripMenuItem
         '
@@ -366,16 +366,16 @@ Partial Class frmLabImporter
         Me.ToolTip1.SetToolTip(Me.ckbx28, "Dermatopathology Report")
         Me.ckbx28.UseVisualStyleBackColor = True
         '
-        'btxExport
+        'btnExport
         '
-        Me.btxExport.DialogResult = System.Windows.Forms.DialogResult.Cancel
-        Me.btxExport.Location = New System.Drawing.Point(173, 543)
-        Me.btxExport.Name = "btxExport"
-        Me.btxExport.Size = New System.Drawing.Size(206, 23)
-        Me.btxExport.TabIndex = 47
-        Me.btxExport.Text = "&Export to EMR as HL7 File"
-        Me.ToolTip1.SetToolTip(Me.btxExport, "Export Results")
-        Me.btxExport.UseVisualStyleBackColor = True
+        Me.btnExport.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.btnExport.Location = New System.Drawing.Point(173, 543)
+        Me.btnExport.Name = "btnExport"
+        Me.btnExport.Size = New System.Drawing.Size(206, 23)
+        Me.btnExport.TabIndex = 47
+        Me.btnExport.Text = "&Export to EMR as HL7 File"
+        Me.ToolTip1.SetToolTip(Me.btnExport, "Export Results")
+        Me.btnExport.UseVisualStyleBackColor = True
         '
         'ckbx0
         '
@@ -918,7 +918,7 @@ Partial Class frmLabImporter
         Me.Controls.Add(Me.boxLName)
         Me.Controls.Add(Me.boxFName)
         Me.Controls.Add(Me.gbxTests)
-        Me.Controls.Add(Me.btxExport)
+        Me.Controls.Add(Me.btnExport)
         Me.Controls.Add(Me.btnLookupID)
         Me.Controls.Add(Me.boxPatientID)
         Me.Controls.Add(Me.gbxDatesTimes)

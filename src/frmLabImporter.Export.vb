@@ -10,7 +10,7 @@ Partial Public Class frmLabImporter
     ''' test whose temp file exists. The temp files are read by fixed row position, so each block
     ''' below depends on the exact row layout its entry screen wrote.
     ''' </summary>
-    Private Sub btxExport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btxExport.Click
+    Private Sub btnExport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExport.Click
         ' AllSet and Duplicate are only assigned in this If, and only in manual mode with all four
         ' Validation flags true. In every other case, the checks further down see whatever values
         ' they already held.
@@ -56,24 +56,18 @@ Partial Public Class frmLabImporter
             MsgBox("Please select at least 1 lab to export", MsgBoxStyle.OkOnly, "No Labs Checked")
         Else
             'These declarations are next here due to possible time changes
-            ConvertedDate = dtpRequested.Value
             ' 14-digit HL7 timestamp in 24-hour time, so 2:05:09 PM ends in 140509.
-            Requested = ConvertedDate.ToString("yyyyMMddHHmmss")
-            ConvertedDate = dtpReceived.Value
-            Received = ConvertedDate.ToString("yyyyMMddHHmmss")
-            ConvertedDate = dtpResulted.Value
-            Resulted = ConvertedDate.ToString("yyyyMMddHHmmss")
+            Requested = dtpRequested.Value.ToString("yyyyMMddHHmmss")
+            Received = dtpReceived.Value.ToString("yyyyMMddHHmmss")
+            Resulted = dtpResulted.Value.ToString("yyyyMMddHHmmss")
             ' When Settings(8, 2) is zero, the two observation pickers are used. Any other value
             ' collapses the observation window to the requested time, with start and end equal.
             If Settings(8, 2) = 0 Then
-                ConvertedDate = dtpObservationStart.Value
-                ObservationStart = ConvertedDate.ToString("yyyyMMddHHmmss")
-                ConvertedDate = dtpObservationEnd.Value
-                ObservationEnd = ConvertedDate.ToString("yyyyMMddHHmmss")
+                ObservationStart = dtpObservationStart.Value.ToString("yyyyMMddHHmmss")
+                ObservationEnd = dtpObservationEnd.Value.ToString("yyyyMMddHHmmss")
             Else
-                ConvertedDate = dtpRequested.Value
-                ObservationStart = ConvertedDate.ToString("yyyyMMddHHmmss")
-                ObservationEnd = ConvertedDate.ToString("yyyyMMddHHmmss")
+                ObservationStart = dtpRequested.Value.ToString("yyyyMMddHHmmss")
+                ObservationEnd = dtpRequested.Value.ToString("yyyyMMddHHmmss")
             End If
             Dim MessageControlID As String
             ' Second-resolution timestamp used as MSH-10, as ORC-9 and as the fallback order ID.
@@ -143,7 +137,7 @@ Partial Public Class frmLabImporter
                     ' Field 3 of the lot row is the order code used in OBR-4.
                     EXPResults(13, 2) = currentRow(3)
 
-                    For Columns = 0 To 11
+                    For Row = 0 To 11
 
                         currentRow = MyReader.ReadFields()
 
@@ -151,20 +145,20 @@ Partial Public Class frmLabImporter
                         '1 - Positive/Negative
                         '2 - Screen Number Coding
                         '3 - Specific Result ID
-                        EXPResults(Columns, 0) = currentRow(0)
+                        EXPResults(Row, 0) = currentRow(0)
                         ' Field 2 is compared with a number, which converts the text; empty or
                         ' non-numeric text raises InvalidCastException. 0 is positive, 1 negative,
                         ' and anything else undetermined and left out of the message.
                         If currentRow(2) = 0 Then
-                            EXPResults(Columns, 1) = "POSITIVE"
-                            EXPResults(Columns, 2) = "A"
+                            EXPResults(Row, 1) = "POSITIVE"
+                            EXPResults(Row, 2) = "A"
                         ElseIf currentRow(2) = 1 Then
-                            EXPResults(Columns, 1) = "NEGATIVE"
-                            EXPResults(Columns, 2) = "N"
+                            EXPResults(Row, 1) = "NEGATIVE"
+                            EXPResults(Row, 2) = "N"
                         Else
-                            EXPResults(Columns, 2) = "U"
+                            EXPResults(Row, 2) = "U"
                         End If
-                        EXPResults(Columns, 3) = currentRow(3)
+                        EXPResults(Row, 3) = currentRow(3)
                     Next
                     currentRow = MyReader.ReadFields()
                     EXPResults(12, 0) = currentRow(0)
@@ -273,62 +267,62 @@ Partial Public Class frmLabImporter
                     Else : EXPResults(24, 2) = "U"
                     End If
 
-                    ' Columns runs on from 18 into the low/high loop below without being reset.
+                    ' Row runs on from 18 into the low/high loop below without being reset.
                     ' The two loops together fill rows 0-22.
-                    Dim Columns As Integer = 0
+                    Dim Row As Integer = 0
 
                     'Pos/Neg Results
                     '0 - Drug
                     '1 - Positive/Negative
                     '2 - Screen Number Coding
                     '3 - Specific Result ID
-                    While Columns < 18
+                    While Row < 18
                         currentRow = MyReader.ReadFields()
-                        EXPResults(Columns, 0) = currentRow(0)
+                        EXPResults(Row, 0) = currentRow(0)
                         ' In this loop the result ID is field 3 and the code field 2. In the
                         ' low/high loop the code is field 1 and the ID field 2.
-                        EXPResults(Columns, 3) = currentRow(3)
+                        EXPResults(Row, 3) = currentRow(3)
                         If currentRow(2) = 0 Then
-                            EXPResults(Columns, 1) = "POSITIVE"
-                            EXPResults(Columns, 2) = "A"
+                            EXPResults(Row, 1) = "POSITIVE"
+                            EXPResults(Row, 2) = "A"
                         ElseIf currentRow(2) = 1 Then
-                            EXPResults(Columns, 1) = "NEGATIVE"
-                            EXPResults(Columns, 2) = "N"
-                        Else : EXPResults(Columns, 2) = "U"
+                            EXPResults(Row, 1) = "NEGATIVE"
+                            EXPResults(Row, 2) = "N"
+                        Else : EXPResults(Row, 2) = "U"
                         End If
-                        Columns = Columns + 1
+                        Row = Row + 1
                     End While
 
                     'Low/High Results
                     '0 - Drug
                     '1 - Low/High
                     '2 - Specific Result ID
-                    While Columns < 23
+                    While Row < 23
                         currentRow = MyReader.ReadFields()
-                        EXPResults(Columns, 0) = currentRow(0)
-                        EXPResults(Columns, 3) = currentRow(2)
+                        EXPResults(Row, 0) = currentRow(0)
+                        EXPResults(Row, 3) = currentRow(2)
                         ' Same six codes as the pass/fail row above.
                         If currentRow(1) = 0 Then
-                            EXPResults(Columns, 1) = "NORMAL"
-                            EXPResults(Columns, 2) = "N"
+                            EXPResults(Row, 1) = "NORMAL"
+                            EXPResults(Row, 2) = "N"
                         ElseIf currentRow(1) = 1 Then
-                            EXPResults(Columns, 1) = "ABNORMAL"
-                            EXPResults(Columns, 2) = "A"
+                            EXPResults(Row, 1) = "ABNORMAL"
+                            EXPResults(Row, 2) = "A"
                         ElseIf currentRow(1) = 2 Then
-                            EXPResults(Columns, 1) = "LOW"
-                            EXPResults(Columns, 2) = "L"
+                            EXPResults(Row, 1) = "LOW"
+                            EXPResults(Row, 2) = "L"
                         ElseIf currentRow(1) = 3 Then
-                            EXPResults(Columns, 1) = "HIGH"
-                            EXPResults(Columns, 2) = "H"
+                            EXPResults(Row, 1) = "HIGH"
+                            EXPResults(Row, 2) = "H"
                         ElseIf currentRow(1) = 4 Then
-                            EXPResults(Columns, 1) = "PASS"
-                            EXPResults(Columns, 2) = "N"
+                            EXPResults(Row, 1) = "PASS"
+                            EXPResults(Row, 2) = "N"
                         ElseIf currentRow(1) = 5 Then
-                            EXPResults(Columns, 1) = "FAIL"
-                            EXPResults(Columns, 2) = "A"
-                        Else : EXPResults(Columns, 2) = "U"
+                            EXPResults(Row, 1) = "FAIL"
+                            EXPResults(Row, 2) = "A"
+                        Else : EXPResults(Row, 2) = "U"
                         End If
-                        Columns = Columns + 1
+                        Row = Row + 1
                     End While
 
                     currentRow = MyReader.ReadFields()
@@ -408,17 +402,17 @@ Partial Public Class frmLabImporter
                     EXPResults(17, 1) = currentRow(1)
                     EXPResults(17, 2) = currentRow(3)
 
-                    For Columns = 0 To 15
+                    For Row = 0 To 15
 
                         currentRow = MyReader.ReadFields()
 
                         '0 - Drug
                         '1 - Positive/Negative
-                        EXPResults(Columns, 0) = currentRow(0)
-                        EXPResults(Columns, 1) = currentRow(1)
+                        EXPResults(Row, 0) = currentRow(0)
+                        EXPResults(Row, 1) = currentRow(1)
                         ' The flag is taken as written in field 2 and not translated, so only a
                         ' literal U suppresses the row below.
-                        EXPResults(Columns, 2) = currentRow(2)
+                        EXPResults(Row, 2) = currentRow(2)
                     Next
                     currentRow = MyReader.ReadFields()
                     EXPResults(16, 0) = currentRow(0)
@@ -1436,7 +1430,7 @@ Partial Public Class frmLabImporter
                     HasResults = False
                     LabNumber = LabNumber + 1
                     Count = 1
-                    Dim manageid As String
+                    Dim ManagementID As String
                     ' Row 0 is the header, rows 1-30 the results, 31 the comment. Only columns 0-6
                     ' are used.
                     Dim EXPResults(31, 29)
@@ -1515,16 +1509,16 @@ Partial Public Class frmLabImporter
                         While Count < 31
                             If EXPResults(Count, 1) <> "" Then
                                 If EXPResults(Count, 6) <> "" Then
-                                    manageid = EXPResults(Count, 6)
+                                    ManagementID = EXPResults(Count, 6)
                                 Else
                                     ' + binds tighter than &, so this is 3000 + LabNumber, then I,
                                     ' then the two-digit set ID. LabNumber 4, I 2 and set ID 1
                                     ' give 3004201.
-                                    manageid = 3000 + LabNumber & I & SecondaryCount.ToString("D2")
+                                    ManagementID = 3000 + LabNumber & I & SecondaryCount.ToString("D2")
                                 End If
                                 ' Unlike the fixed tests, units, range and flag all come from the
                                 ' file, into OBX-6, OBX-7 and OBX-8.
-                                sw.WriteLine("OBX|" & SecondaryCount & "|ST|" & manageid & "^" & EXPResults(Count, 0) & "||" & EXPResults(Count, 1) & "|" & EXPResults(Count, 2) & "|" & EXPResults(Count, 3) & "|" & EXPResults(Count, 4) & "|||F|||" & ObservationStart)
+                                sw.WriteLine("OBX|" & SecondaryCount & "|ST|" & ManagementID & "^" & EXPResults(Count, 0) & "||" & EXPResults(Count, 1) & "|" & EXPResults(Count, 2) & "|" & EXPResults(Count, 3) & "|" & EXPResults(Count, 4) & "|||F|||" & ObservationStart)
                                 SecondaryCount = SecondaryCount + 1
                             End If
                             ' The note is written whenever column 5 has text, whether or not that

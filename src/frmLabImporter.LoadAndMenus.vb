@@ -13,7 +13,7 @@ Partial Public Class frmLabImporter
                 If System.IO.File.Exists("UpdateLabImporterPro.exe") Then
                     My.Computer.FileSystem.DeleteFile("UpdateLabImporterPro.exe")
                 End If
-                My.Computer.FileSystem.RenameFile(("UpdateLabImporterPro.temp"), "UpdateLabImporterPro.exe")
+                My.Computer.FileSystem.RenameFile("UpdateLabImporterPro.temp", "UpdateLabImporterPro.exe")
             End If
         Catch ex As Exception
         End Try
@@ -39,11 +39,11 @@ Partial Public Class frmLabImporter
             Dim wLotExp As New System.IO.StreamWriter("LotExpPro.sli", False)
 
             'write Lot Exp Titles
-            Dim count4 As Integer
-            count4 = 0
-            While count4 < 29
+            Dim lotRow As Integer
+            lotRow = 0
+            While lotRow < 29
                 wLotExp.WriteLine("|||||")
-                count4 = count4 + 1
+                lotRow = lotRow + 1
             End While
             wLotExp.Close()
 
@@ -54,30 +54,30 @@ Partial Public Class frmLabImporter
         Using tfp2 As New Microsoft.VisualBasic.FileIO.TextFieldParser("LotExpPro.sli")
             tfp2.TextFieldType = Microsoft.VisualBasic.FileIO.FieldType.Delimited
             tfp2.SetDelimiters("|")
-            Dim count5 As Integer
-            count5 = 0
+            Dim lotRow As Integer
+            lotRow = 0
 
             While Not tfp2.EndOfData
                 itms2 = tfp2.ReadFields()
-                LotExp(count5, 0) = itms2(0)
-                LotExp(count5, 1) = itms2(1)
+                LotExp(lotRow, 0) = itms2(0)
+                LotExp(lotRow, 1) = itms2(1)
 
                 'for versions before 4.3.5.2
                 If UBound(itms2) = 1 Then
-                    LotExp(count5, 2) = ""
-                    LotExp(count5, 3) = ""
-                    LotExp(count5, 4) = ""
-                    LotExp(count5, 5) = ""
+                    LotExp(lotRow, 2) = ""
+                    LotExp(lotRow, 3) = ""
+                    LotExp(lotRow, 4) = ""
+                    LotExp(lotRow, 5) = ""
                     'end for verions before 4.3.5.2
                 Else
-                    LotExp(count5, 2) = itms2(2)
-                    LotExp(count5, 3) = itms2(3)
-                    LotExp(count5, 4) = itms2(4)
-                    LotExp(count5, 5) = itms2(5)
+                    LotExp(lotRow, 2) = itms2(2)
+                    LotExp(lotRow, 3) = itms2(3)
+                    LotExp(lotRow, 4) = itms2(4)
+                    LotExp(lotRow, 5) = itms2(5)
                     'end for versions after 4.3.5.2
                 End If
 
-                count5 = count5 + 1
+                lotRow = lotRow + 1
             End While
             itms2 = Nothing
             tfp2.Close()
@@ -173,9 +173,7 @@ Partial Public Class frmLabImporter
             Settings(8, 3) = CStr(0)
 
             'Observation Date
-            Dim d As Date
-            d = Now()
-            Settings(8, 5) = d.ToString("MM-dd-yyyy")
+            Settings(8, 5) = Now.ToString("MM-dd-yyyy")
 
             'clear order validation
             Settings(8, 6) = Nothing
@@ -208,15 +206,13 @@ Partial Public Class frmLabImporter
             DownloadProgramVersion()
 
             Dim progVers As String
-            progVers = My.Computer.FileSystem.ReadAllText(("Program.version"))
+            progVers = My.Computer.FileSystem.ReadAllText("Program.version")
 
             'if new version
             If progVers <> VersionDate Then
                 frmUpdate.Show()
             Else
-                Dim myCurrentDate As Date
-                myCurrentDate = Now()
-                Settings(8, 5) = myCurrentDate.ToString("MM-dd-yyyy")
+                Settings(8, 5) = Now.ToString("MM-dd-yyyy")
             End If
 
         End If
@@ -225,7 +221,7 @@ Partial Public Class frmLabImporter
         Me.Text = "Lab Importer Professional - Build: " & VersionDate & " - " & ChrW(169) & "2012-2016"
 
         'create temp folder for this instance of Lab Importer Pro
-        System.IO.Directory.CreateDirectory("TempFiles" & CStr(Instance))
+        System.IO.Directory.CreateDirectory("TempFiles" & Instance)
 
         ResetDatesTimes()
 
@@ -271,7 +267,7 @@ Partial Public Class frmLabImporter
         frmCleanUp.Show()
     End Sub
 
-    Private Sub ManagePatientstxtToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ManagePatientstxtToolStripMenuItem1.Click
+    Private Sub ManagePatientstxtToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ManagePatientstxtToolStripMenuItem.Click
         frmManagePatients.Show()
     End Sub
 
@@ -413,10 +409,10 @@ Partial Public Class frmLabImporter
                 My.Computer.FileSystem.DeleteFile("Program.version")
             End If
 
-            My.Computer.FileSystem.RenameFile(("Program.version.temp"), "Program.version")
+            My.Computer.FileSystem.RenameFile("Program.version.temp", "Program.version")
 
         Catch ex As Exception
-            My.Computer.FileSystem.WriteAllText(("Program.version"), VersionDate, False)
+            My.Computer.FileSystem.WriteAllText("Program.version", VersionDate, False)
         End Try
 
     End Sub
@@ -490,7 +486,7 @@ Partial Public Class frmLabImporter
                 My.Computer.FileSystem.DeleteFile("Program.version")
             End If
 
-            My.Computer.FileSystem.RenameFile(("Program.version.temp"), "Program.version")
+            My.Computer.FileSystem.RenameFile("Program.version.temp", "Program.version")
         Catch ex As Exception
 
         End Try
@@ -505,7 +501,7 @@ Partial Public Class frmLabImporter
 
     End Sub
 
-    Private Sub ExitToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
+    Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
 
         'set settings
         frmSettings.SaveSettings()
@@ -516,7 +512,7 @@ Partial Public Class frmLabImporter
         Validation = Nothing
 
         'remove temp files folder
-        System.IO.Directory.Delete("TempFiles" & CStr(Instance), True)
+        System.IO.Directory.Delete("TempFiles" & Instance, True)
 
         End
 
@@ -533,7 +529,7 @@ Partial Public Class frmLabImporter
         Validation = Nothing
 
         'remove temp files folder
-        System.IO.Directory.Delete("TempFiles" & CStr(Instance), True)
+        System.IO.Directory.Delete("TempFiles" & Instance, True)
 
         End
 

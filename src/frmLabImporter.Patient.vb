@@ -63,7 +63,7 @@ Partial Public Class frmLabImporter
 
         boxUPIN.Enabled = True
         ' The label is UPIN when the flag is "U" or not yet set, and NPI for any other value.
-        If Settings(7, 0) = "U" = True Or Settings(7, 0) = "" = True Then
+        If Settings(7, 0) = "U" Or Settings(7, 0) = "" Then
             boxUPIN.Text = "UPIN"
         Else
             boxUPIN.Text = "NPI"
@@ -207,13 +207,13 @@ Partial Public Class frmLabImporter
             Parser.SetDelimiters("|")
 
             Dim currentRow As String()
-            Dim exists As Boolean = 0
+            Dim exists As Boolean = False
 
             'Loop through Patients.txt until reaching end of file
             While Not Parser.EndOfData
                 currentRow = Parser.ReadFields
                 If currentRow(0) = boxPatientID.Text Then
-                    exists = 1
+                    exists = True
                 End If
 
             End While
@@ -250,7 +250,7 @@ Partial Public Class frmLabImporter
             Parser.SetDelimiters("|")
 
             Dim currentRow As String()
-            Dim exists As Boolean = 0
+            Dim exists As Boolean = False
 
             'Loop through Patients.txt until reaching end of file
             While Not Parser.EndOfData
@@ -260,7 +260,7 @@ Partial Public Class frmLabImporter
                 ' The loop does not stop at the first match. If an ID appears on several rows, the
                 ' last matching row fills the fields.
                 If currentRow(0) = boxPatientID.Text Then
-                    exists = 1
+                    exists = True
                     AllSet = True
 
                     boxFName.Text = currentRow(1)
@@ -295,7 +295,7 @@ Partial Public Class frmLabImporter
                 MsgBox("Please enter a patient ID and then click Lookup ID", vbOKOnly, "No ID Selected")
                 boxPatientID.Select()
             Else
-                If boxFName.Text = "First Name" = True Or exists = False Then
+                If boxFName.Text = "First Name" Or exists = False Then
                     MsgBox("Patient ID not found in patient list." & vbCrLf & vbCrLf & "Check ID, update Patients.txt file, or select Manual Entry",
                            vbOKOnly, "Patient Not Found")
 

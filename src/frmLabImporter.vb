@@ -69,7 +69,7 @@ Partial Public Class frmLabImporter
     Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ckbx28 As System.Windows.Forms.CheckBox
-    Friend WithEvents btxExport As System.Windows.Forms.Button
+    Friend WithEvents btnExport As System.Windows.Forms.Button
     Friend WithEvents LotAndExpDateToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ckbx0 As System.Windows.Forms.CheckBox
     Friend WithEvents ckbx2 As System.Windows.Forms.CheckBox
@@ -116,12 +116,8 @@ Partial Public Class frmLabImporter
     Friend WithEvents StartOverToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents boxUPIN As System.Windows.Forms.TextBox
     Friend WithEvents ckbxMultiFunction As System.Windows.Forms.CheckBox
-    ''' <summary>
-    ''' Despite its name, this field is a separator. The menu item of that name is the field ending
-    ''' in 1.
-    ''' </summary>
-    Friend WithEvents ManagePatientstxtToolStripMenuItem As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents ManagePatientstxtToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ManagePatientstxtToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents boxProviderFirst As System.Windows.Forms.TextBox
     Friend WithEvents pbxSearch As System.Windows.Forms.PictureBox
     Friend WithEvents LoadLabCodesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -131,7 +127,7 @@ Partial Public Class frmLabImporter
     Friend WithEvents ListOrderedLabsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents boxOrderID As System.Windows.Forms.TextBox
     Friend WithEvents lblOrderID As System.Windows.Forms.Label
-    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents UpdateLabCodesFromPreviousResultToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents btnYesterday As System.Windows.Forms.Button
     Friend WithEvents btnCopyTimes As System.Windows.Forms.Button

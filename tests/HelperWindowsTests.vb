@@ -122,7 +122,7 @@ Public Class HelperWindowsTests
     Public Sub A_patient_edited_and_one_deleted_in_Patients_txt_are_then_looked_up()
         Ui.Run(Sub()
                    Dim main = Lab.MainWindow()
-                   main.ManagePatientstxtToolStripMenuItem1.PerformClick()
+                   main.ManagePatientstxtToolStripMenuItem.PerformClick()
                    Dim f = Ui.Forms.frmManagePatients
                    Assert.Equal(2, f.dgvPatients.Rows.Count)
                    f.dgvPatients.Rows(1).Cells(2).Value = "SMITH"

@@ -94,7 +94,7 @@ Module Lab
     ''' <summary>Clicks Export on the main window; returns the lines of the HL7 file it wrote, or Nothing.</summary>
     Public Function Export() As String()
         Dim before = Directory.GetFiles(Results)
-        Ui.Forms.frmLabImporter.btxExport.PerformClick()
+        Ui.Forms.frmLabImporter.btnExport.PerformClick()
         Dim made = Directory.GetFiles(Results).Except(before).ToList()
         If made.Count = 0 Then Return Nothing
         Return File.ReadAllLines(made.Single())
