@@ -39,10 +39,10 @@ Partial Public Class frmCustom
 #Region "Note Buttons"
     ''' <summary>
     ''' Note buttons are numbered from 0, so the suffix in each name equals the NoteNumber it sets:
-    ''' ckbNote0 sets 0 and ckbxNote29 sets 29. Unlike the value and range boxes, there is no offset
+    ''' ckbxNote0 sets 0 and ckbxNote29 sets 29. Unlike the value and range boxes, there is no offset
     ''' here.
     ''' </summary>
-    Private Sub ckbNote0_Click(sender As Object, e As EventArgs) Handles ckbxNote0.Click
+    Private Sub ckbxNote0_Click(sender As Object, e As EventArgs) Handles ckbxNote0.Click
         NoteNumber = 0
         ' NoteNumber is assigned before Show so the row index is already in place when the note
         ' window opens. frmNote here is the form's default instance. Show is modeless and returns

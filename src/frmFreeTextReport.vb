@@ -94,7 +94,7 @@ Public Class frmFreeTextReport
                 boxLabCode.Text = "Report"
             End If
             ' write det2 to temp file
-            Dim tempwriter As New StreamWriter(("TempFiles" & frmLabImporter.Instance & "/FreeTextReport.tmp"))
+            Dim tempwriter As New StreamWriter("TempFiles" & frmLabImporter.Instance & "/FreeTextReport.tmp")
             tempwriter.WriteLine(boxTitle.Text & "|" & boxLabName.Text & "|" & boxLabCode.Text)
             tempwriter.Close()
 
