@@ -163,17 +163,17 @@ Public Class frmCustomCassette
     ''' Leaving an abbreviation box always overwrites both the LOINC and full-name boxes in its row,
     ''' discarding any manual edits there.
     ''' </summary>
-    Private Sub BoxDrug0_Leave(sender As Object, e As EventArgs) Handles boxDrug0.Leave
+    Private Sub boxDrug0_Leave(sender As Object, e As EventArgs) Handles boxDrug0.Leave
         boxLOINC0.Text = AutoLOINC(boxDrug0.Text)
         boxLong0.Text = AutoLongDrugName(boxDrug0.Text)
     End Sub
 
-    Private Sub BoxDrug1_Leave(sender As Object, e As EventArgs) Handles boxDrug1.Leave
+    Private Sub boxDrug1_Leave(sender As Object, e As EventArgs) Handles boxDrug1.Leave
         boxLOINC1.Text = AutoLOINC(boxDrug1.Text)
         boxLong1.Text = AutoLongDrugName(boxDrug1.Text)
     End Sub
 
-    Private Sub BoxDrug2_Leave(sender As Object, e As EventArgs) Handles boxDrug2.Leave
+    Private Sub boxDrug2_Leave(sender As Object, e As EventArgs) Handles boxDrug2.Leave
         boxLOINC2.Text = AutoLOINC(boxDrug2.Text)
         boxLong2.Text = AutoLongDrugName(boxDrug2.Text)
     End Sub

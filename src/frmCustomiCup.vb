@@ -260,19 +260,19 @@ Public Class frmCustomiCup
         boxLOINC22.Text = CheckLOINC(boxLOINC22.Text)
     End Sub
 
-    Private Sub BoxDrug0_Leave(sender As Object, e As System.EventArgs) Handles boxDrug0.Leave
+    Private Sub boxDrug0_Leave(sender As Object, e As System.EventArgs) Handles boxDrug0.Leave
         ' Leaving a short-name box always overwrites both its LOINC and long-name boxes with the
         ' automatic values, replacing anything typed there by hand.
         boxLOINC0.Text = AutoLOINC(boxDrug0.Text)
         boxLong0.Text = AutoLongDrugName(boxDrug0.Text)
     End Sub
 
-    Private Sub BoxDrug1_Leave(sender As Object, e As System.EventArgs) Handles boxDrug1.Leave
+    Private Sub boxDrug1_Leave(sender As Object, e As System.EventArgs) Handles boxDrug1.Leave
         boxLOINC1.Text = AutoLOINC(boxDrug1.Text)
         boxLong1.Text = AutoLongDrugName(boxDrug1.Text)
     End Sub
 
-    Private Sub BoxDrug2_Leave(sender As Object, e As System.EventArgs) Handles boxDrug2.Leave
+    Private Sub boxDrug2_Leave(sender As Object, e As System.EventArgs) Handles boxDrug2.Leave
         boxLOINC2.Text = AutoLOINC(boxDrug2.Text)
         boxLong2.Text = AutoLongDrugName(boxDrug2.Text)
     End Sub

@@ -241,10 +241,7 @@ Public Class frmLotExp
         frmLotExpEntry.Show()
     End Sub
 
-    ''' <summary>
-    ''' The Handles clause binds this to boxLot10; the method name has no effect on that.
-    ''' </summary>
-    Private Sub boxLot110_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles boxLot10.DoubleClick
+    Private Sub boxLot10_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles boxLot10.DoubleClick
         frmLotExpEntry.Text = lblName10.Text
         frmLotExpEntry.boxLot1.Text = boxLot10.Text
         frmLotExpEntry.boxLot2.Text = frmLabImporter.LotExp(10, 2)
@@ -364,10 +361,7 @@ Public Class frmLotExp
         frmLotExpEntry.Show()
     End Sub
 
-    ''' <summary>
-    ''' The Handles clause binds this to boxLot20; the method name has no effect on that.
-    ''' </summary>
-    Private Sub boxLot210_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles boxLot20.DoubleClick
+    Private Sub boxLot20_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles boxLot20.DoubleClick
         frmLotExpEntry.Text = lblName20.Text
         frmLotExpEntry.boxLot1.Text = boxLot20.Text
         frmLotExpEntry.boxLot2.Text = frmLabImporter.LotExp(20, 2)
