@@ -3,22 +3,22 @@ Public Class frmChangePhysician
     Private Sub frmChangePhysician_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim physicianUPIN(199) As String
         Dim physicianList(199, 1) As String
-        Dim patientID(199) As String
+        Dim physicianID(199) As String
 
-        Dim patientCount As Integer = 0
-        Dim reportCount As Integer = 0
+        Dim physicianIndex As Integer = 0
+        Dim physicianCount As Integer = 0
         Dim patientLast, patientFirst, patientUPIN As String
 
-        Using reportFile As Microsoft.VisualBasic.FileIO.TextFieldParser = New Microsoft.VisualBasic.FileIO.TextFieldParser("Patients.txt")
-            reportFile.TextFieldType = FileIO.FieldType.Delimited
-            reportFile.SetDelimiters("|")
+        Using patientFile As Microsoft.VisualBasic.FileIO.TextFieldParser = New Microsoft.VisualBasic.FileIO.TextFieldParser("Patients.txt")
+            patientFile.TextFieldType = FileIO.FieldType.Delimited
+            patientFile.SetDelimiters("|")
 
             Dim patientString() As String
 
-            While reportFile.EndOfData = False
+            While patientFile.EndOfData = False
                 ' Each row needs at least eight fields: field 5 is the UPIN, 6 the last name and 7
                 ' the first name.
-                patientString = reportFile.ReadFields
+                patientString = patientFile.ReadFields
                 patientLast = patientString(6)
                 patientFirst = patientString(7)
                 patientUPIN = patientString(5)
@@ -27,27 +27,27 @@ Public Class frmChangePhysician
                 ' literal are skipped. The arrays hold 200 entries, so a 201st distinct UPIN
                 ' throws IndexOutOfRangeException.
                 If physicianUPIN.Contains(patientUPIN) = False And patientUPIN <> "PRAXIS3.PROVIDER.UPIN" Then
-                    physicianUPIN(patientCount) = patientUPIN
-                    physicianList(patientCount, 0) = patientFirst
-                    physicianList(patientCount, 1) = patientLast
-                    patientID(patientCount) = patientUPIN
-                    patientCount += 1
-                    reportCount += 1
+                    physicianUPIN(physicianIndex) = patientUPIN
+                    physicianList(physicianIndex, 0) = patientFirst
+                    physicianList(physicianIndex, 1) = patientLast
+                    physicianID(physicianIndex) = patientUPIN
+                    physicianIndex += 1
+                    physicianCount += 1
                 End If
             End While
             patientString = Nothing
             physicianUPIN = Nothing
         End Using
 
-        patientCount = 0
+        physicianIndex = 0
 
-        While patientCount < reportCount
+        While physicianIndex < physicianCount
             ' The item text is "Last, First, UPIN", the order SelectPhysician splits it back into.
-            boxPhysicianList.Items.Add(physicianList(patientCount, 1) & ", " & physicianList(patientCount, 0) & ", " & patientID(patientCount))
-            patientCount += 1
+            boxPhysicianList.Items.Add(physicianList(physicianIndex, 1) & ", " & physicianList(physicianIndex, 0) & ", " & physicianID(physicianIndex))
+            physicianIndex += 1
         End While
         physicianList = Nothing
-        patientID = Nothing
+        physicianID = Nothing
     End Sub
 
 

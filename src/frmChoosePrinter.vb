@@ -1,6 +1,6 @@
 Public Class frmChoosePrinter
 
-    Private Sub ListBox1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles boxInstalledPrinters.DoubleClick
+    Private Sub boxInstalledPrinters_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles boxInstalledPrinters.DoubleClick
         ' -1 means no item is selected.
         If boxInstalledPrinters.SelectedIndex > -1 Then
 

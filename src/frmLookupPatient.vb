@@ -61,9 +61,9 @@ Public Class frmLookupPatient
         If lbxPatients.SelectedIndex <> -1 Then
             ' Item text is "Last, First | field 4 | ID", so the third piece is field 0; Search
             ' must keep this order.
-            Dim sep1 As String() = Split(CStr(lbxPatients.SelectedItem), " | ")
-            frmLabImporter.boxPatientID.Text = sep1(2)
-            sep1 = Nothing
+            Dim itemParts As String() = Split(CStr(lbxPatients.SelectedItem), " | ")
+            frmLabImporter.boxPatientID.Text = itemParts(2)
+            itemParts = Nothing
             frmLabImporter.LookupID()
             Me.Close()
         End If

@@ -169,7 +169,7 @@ Public Class frmSettings
         'Lists all printers
         frmChoosePrinter.boxInstalledPrinters.Items.Clear()
         For Each Print As String In PrinterSettings.InstalledPrinters
-            frmChoosePrinter.boxInstalledPrinters.Items.Add(Print.ToString)
+            frmChoosePrinter.boxInstalledPrinters.Items.Add(Print)
         Next
 
         ' The form is hidden rather than closed, so edits not yet saved stay in the boxes.

@@ -19,9 +19,8 @@ Public Class frmUpdate
     End Sub
 
     Private Sub btnDownload_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDownload.Click
-        Dim d As Date = Now
         ' Stored and saved first so the next Last Update title shows this day, as MM-dd-yyyy.
-        frmLabImporter.Settings(8, 5) = d.ToString("MM-dd-yyyy")
+        frmLabImporter.Settings(8, 5) = Now.ToString("MM-dd-yyyy")
         frmSettings.SaveSettings()
         frmLabImporter.LotExp = Nothing
         frmLabImporter.Settings = Nothing
