@@ -174,23 +174,23 @@ Public Class frmFecalBlood
     End Sub
 
     Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
-        Dim f As Boolean = Nothing
+        Dim AnyCardUsed As Boolean
 
         ' At least one card must be in use. Otherwise the form stays open and nothing is written.
         If cbx1.Text = "NOT USED" And cbx2.Text = "NOT USED" And cbx3.Text = "NOT USED" Then
             MsgBox("Please select 1 card to export.")
-            f = False
+            AnyCardUsed = False
         Else
-            f = True
+            AnyCardUsed = True
         End If
 
         ' The old file is removed only when the save will go ahead, so a rejected save keeps the
         ' earlier data.
-        If File.Exists("TempFiles" & frmLabImporter.Instance & "/FecalBlood.tmp") And f = True Then
+        If File.Exists("TempFiles" & frmLabImporter.Instance & "/FecalBlood.tmp") And AnyCardUsed = True Then
             File.Delete("TempFiles" & frmLabImporter.Instance & "/FecalBlood.tmp")
         End If
 
-        If f = True Then
+        If AnyCardUsed = True Then
             If boxLabCode.Text = "" Then boxLabCode.Text = "8227X"
             Dim eWriter As New System.IO.StreamWriter("TempFiles" & frmLabImporter.Instance & "/FecalBlood.tmp")
 

@@ -159,16 +159,16 @@ Public Class frmUrinalysis1
 
 
         'Applicable to all
-        Dim tmp1() As String
+        Dim LabInfo() As String
         For i = 0 To 30
             If frmLabImporter.Settings(10, i) <> "" Then
                 ' Each non-empty setting is "code^name". Field 1 fills the list here, and field 0
                 ' is read back as the code when a name is picked.
-                tmp1 = Split(frmLabImporter.Settings(10, i), "^")
-                boxLabName.Items.Add(tmp1(1))
+                LabInfo = Split(frmLabImporter.Settings(10, i), "^")
+                boxLabName.Items.Add(LabInfo(1))
             End If
         Next
-        tmp1 = Nothing
+        LabInfo = Nothing
         ' The blank item lets the user pick no lab.
         boxLabName.Items.Add("")
         boxLabName.SelectedIndex = -1
@@ -191,9 +191,9 @@ Public Class frmUrinalysis1
     Private Sub boxLabName_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles boxLabName.SelectedIndexChanged
         ' Index -1 occurs when the list is cleared on load. There is no setting to read then.
         If boxLabName.SelectedIndex < 0 Then Exit Sub
-        Dim tmp1() As String = Split(frmLabImporter.OrderedLab(boxLabName.SelectedIndex), "^")
-        boxLabCode.Text = tmp1(0)
-        tmp1 = Nothing
+        Dim LabInfo() As String = Split(frmLabImporter.OrderedLab(boxLabName.SelectedIndex), "^")
+        boxLabCode.Text = LabInfo(0)
+        LabInfo = Nothing
     End Sub
 
     '***  LOT/EXP ***
@@ -479,50 +479,49 @@ Public Class frmUrinalysis1
     ''' </summary>
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
 
-        ' Act1 gates both the delete and the rewrite, so an incomplete entry leaves any earlier
+        ' AllEntered gates both the delete and the rewrite, so an incomplete entry leaves any earlier
         ' temp file untouched.
-        Dim Act1 As Boolean
-        Act1 = Nothing
+        Dim AllEntered As Boolean
 
         'if all values are not null, save. If not, provide error message.
         If boxGLU.Text = "" Or boxBIL.Text = "" Or boxKET.Text = "" Or boxSG.Text = "" Or boxBLO.Text = "" Or boxpH.Text = "" Or boxPRO.Text = "" Or boxURO.Text = "" Or boxNIT.Text = "" Or boxLEU.Text = "" _
             Or boxSG.Text.Split("."c).Length - 1 > 1 Or boxpH.Text.Split("."c).Length - 1 > 1 Or boxURO.Text.Split("."c).Length - 1 > 1 Then
             MsgBox("Please enter all values.")
-            Act1 = False
+            AllEntered = False
         Else
-            Act1 = True
+            AllEntered = True
         End If
 
         'Delete files if they exist modified 5/30/13
-        If File.Exists("TempFiles" & frmLabImporter.Instance & "/Urinalysis1.tmp") And Act1 = True Then
+        If File.Exists("TempFiles" & frmLabImporter.Instance & "/Urinalysis1.tmp") And AllEntered = True Then
             File.Delete("TempFiles" & frmLabImporter.Instance & "/Urinalysis1.tmp")
         End If
 
         'Write to TMP file
-        If Act1 = True Then
+        If AllEntered = True Then
             ' A blank lab code is saved as 81003. On load, the form treats that value the same as
             ' blank.
             If boxLabCode.Text = "" Then boxLabCode.Text = "81003"
 
-            Dim currentRow As StreamWriter = New StreamWriter("TempFiles" & frmLabImporter.Instance & "/Urinalysis1.tmp")
-            currentRow.WriteLine(boxLot.Text & "|" & boxExp.Text & "|" & boxLabName.Text & "|" & boxLabCode.Text)
-            currentRow.WriteLine("COLOR" & "|" & cbxColor.Text & "|" & Result(0))
-            currentRow.WriteLine("CLARITY" & "|" & cbxClarity.Text & "|" & Result(1))
+            Dim File1 As StreamWriter = New StreamWriter("TempFiles" & frmLabImporter.Instance & "/Urinalysis1.tmp")
+            File1.WriteLine(boxLot.Text & "|" & boxExp.Text & "|" & boxLabName.Text & "|" & boxLabCode.Text)
+            File1.WriteLine("COLOR" & "|" & cbxColor.Text & "|" & Result(0))
+            File1.WriteLine("CLARITY" & "|" & cbxClarity.Text & "|" & Result(1))
             ' The third field of this row is always "N". The load reads only the unit from field
             ' 1.
-            currentRow.WriteLine("SG" & "|" & cbxSG.Text & "|N") 'this is the unit of measurement for the test result
-            currentRow.WriteLine("GLUCOSE" & "|" & boxGLU.Text & "|" & Result(2))
-            currentRow.WriteLine("BILIRUBIN" & "|" & boxBIL.Text & "|" & Result(3))
-            currentRow.WriteLine("KETONE" & "|" & boxKET.Text & "|" & Result(4))
-            currentRow.WriteLine("SPECIFIC GRAVITY" & "|" & boxSG.Text & "|" & Result(5)) 'this is the test result
-            currentRow.WriteLine("BLOOD" & "|" & boxBLO.Text & "|" & Result(6))
-            currentRow.WriteLine("pH" & "|" & boxpH.Text & "|" & Result(7))
-            currentRow.WriteLine("PROTEIN" & "|" & boxPRO.Text & "|" & Result(8))
-            currentRow.WriteLine("UROBILINOGEN" & "|" & boxURO.Text & "|" & Result(9))
-            currentRow.WriteLine("NITRITE" & "|" & boxNIT.Text & "|" & Result(10))
-            currentRow.WriteLine("LEUKOCYTES" & "|" & boxLEU.Text & "|" & Result(11))
-            currentRow.WriteLine("Comment" & "|" & frmLabImporter.OneLine(boxComment.Text))
-            currentRow.Close()
+            File1.WriteLine("SG" & "|" & cbxSG.Text & "|N") 'this is the unit of measurement for the test result
+            File1.WriteLine("GLUCOSE" & "|" & boxGLU.Text & "|" & Result(2))
+            File1.WriteLine("BILIRUBIN" & "|" & boxBIL.Text & "|" & Result(3))
+            File1.WriteLine("KETONE" & "|" & boxKET.Text & "|" & Result(4))
+            File1.WriteLine("SPECIFIC GRAVITY" & "|" & boxSG.Text & "|" & Result(5)) 'this is the test result
+            File1.WriteLine("BLOOD" & "|" & boxBLO.Text & "|" & Result(6))
+            File1.WriteLine("pH" & "|" & boxpH.Text & "|" & Result(7))
+            File1.WriteLine("PROTEIN" & "|" & boxPRO.Text & "|" & Result(8))
+            File1.WriteLine("UROBILINOGEN" & "|" & boxURO.Text & "|" & Result(9))
+            File1.WriteLine("NITRITE" & "|" & boxNIT.Text & "|" & Result(10))
+            File1.WriteLine("LEUKOCYTES" & "|" & boxLEU.Text & "|" & Result(11))
+            File1.WriteLine("Comment" & "|" & frmLabImporter.OneLine(boxComment.Text))
+            File1.Close()
 
             Result = Nothing
 
